@@ -317,7 +317,6 @@ Partial Class Form1
         Me.dgvOxidesAmf.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesAmf.Name = "dgvOxidesAmf"
         Me.dgvOxidesAmf.RowHeadersVisible = False
-        Me.dgvOxidesAmf.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         Me.dgvOxidesAmf.Size = New System.Drawing.Size(120, 337)
         Me.dgvOxidesAmf.TabIndex = 19
         Me.clmOxName.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
@@ -339,6 +338,7 @@ Partial Class Form1
         Me.clmOxValue.HeaderText = "wt.%"
         Me.clmOxValue.Name = "clmOxValue"
         Me.clmOxValue.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.dgvOxidesAmf.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         Me.cmnuEditData.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.itmCopyData, Me.itmPasteData})
         Me.cmnuEditData.Name = "cmnuEditData"
         Me.cmnuEditData.Size = New System.Drawing.Size(194, 48)

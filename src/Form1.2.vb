@@ -78,7 +78,6 @@ Partial Public Class Form1
         Me.dgvOxidesMic.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesMic.Name = "dgvOxidesMic"
         Me.dgvOxidesMic.RowHeadersVisible = False
-        Me.dgvOxidesMic.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         Me.dgvOxidesMic.Size = New System.Drawing.Size(120, 295)
         Me.dgvOxidesMic.TabIndex = 19
         '
@@ -104,6 +103,7 @@ Partial Public Class Form1
         Me.DataGridViewTextBoxColumn18.HeaderText = "wt.%"
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         Me.DataGridViewTextBoxColumn18.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.dgvOxidesMic.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         '
         'tbGarnet
         '
@@ -864,7 +864,6 @@ Partial Public Class Form1
         Me.dgvOxidesGrt.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesGrt.Name = "dgvOxidesGrt"
         Me.dgvOxidesGrt.RowHeadersVisible = False
-        Me.dgvOxidesGrt.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         Me.dgvOxidesGrt.Size = New System.Drawing.Size(120, 306)
         Me.dgvOxidesGrt.TabIndex = 19
         '
@@ -890,6 +889,7 @@ Partial Public Class Form1
         Me.DataGridViewTextBoxColumn20.HeaderText = "wt.%"
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         Me.DataGridViewTextBoxColumn20.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.dgvOxidesGrt.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         '
         'tbFs
         '

@@ -166,7 +166,6 @@ Partial Class Form1
         Me.dgvOxidesPxn.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesPxn.Name = "dgvOxidesPxn"
         Me.dgvOxidesPxn.RowHeadersVisible = False
-        Me.dgvOxidesPxn.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         Me.dgvOxidesPxn.Size = New System.Drawing.Size(120, 337)
         Me.dgvOxidesPxn.TabIndex = 19
         '
@@ -192,6 +191,7 @@ Partial Class Form1
         Me.DataGridViewTextBoxColumn2.HeaderText = "wt.%"
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.dgvOxidesPxn.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         '
         'tbMica
         '

@@ -544,7 +544,6 @@ Partial Class Form1
         Me.dgvOxidesFs.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesFs.Name = "dgvOxidesFs"
         Me.dgvOxidesFs.RowHeadersVisible = False
-        Me.dgvOxidesFs.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         Me.dgvOxidesFs.Size = New System.Drawing.Size(120, 337)
         Me.dgvOxidesFs.TabIndex = 19
         '
@@ -570,6 +569,7 @@ Partial Class Form1
         Me.DataGridViewTextBoxColumn22.HeaderText = "wt.%"
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         Me.DataGridViewTextBoxColumn22.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.dgvOxidesFs.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         '
         'tbAnyMin
         '

@@ -192,7 +192,6 @@ Partial Class Form1
         Me.dgvOxidesAny.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesAny.Name = "dgvOxidesAny"
         Me.dgvOxidesAny.RowHeadersVisible = False
-        Me.dgvOxidesAny.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         Me.dgvOxidesAny.Size = New System.Drawing.Size(120, 306)
         Me.dgvOxidesAny.TabIndex = 19
         '
@@ -218,6 +217,7 @@ Partial Class Form1
         Me.DataGridViewTextBoxColumn24.HeaderText = "wt.%"
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         Me.DataGridViewTextBoxColumn24.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.dgvOxidesAny.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         '
         'TextBox2
         '

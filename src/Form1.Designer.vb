@@ -466,7 +466,6 @@ Partial Class Form1
         Me.tbHbl.Controls.Add(Me.gbFormulaAmf)
         Me.tbHbl.Controls.Add(Me.gbCalcDataAmf)
         Me.tbHbl.Controls.Add(Me.gbInpAmf)
-        Me.tbHbl.ImageKey = "(отсутствует)"
         Me.tbHbl.Location = New System.Drawing.Point(4, 22)
         Me.tbHbl.Name = "tbHbl"
         Me.tbHbl.Padding = New System.Windows.Forms.Padding(3)

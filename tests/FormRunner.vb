@@ -1,0 +1,54 @@
+' Runs each test on its own STA thread with a shown Form1, as the program shows it. Under Mono two
+' forms built at once crash the test host, so xunit runs the tests one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Friend Module FormRunner
+
+    Sub OnStaThread(ByVal work As Action)
+        Dim failure As Exception = Nothing
+        Dim t As New Threading.Thread(Sub()
+                                          Try
+                                              work()
+                                          Catch ex As Exception
+                                              failure = ex
+                                          End Try
+                                      End Sub)
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    Sub WithForm(ByVal test As Action(Of Form1))
+        OnStaThread(Sub()
+                        Using f As New Form1()
+                            f.Show()
+                            Application.DoEvents()
+                            test(f)
+                        End Using
+                    End Sub)
+    End Sub
+
+    ' Shows the tab, types the values into the oxide grid's rows by label and presses Calc.
+    Sub Calc(ByVal f As Form1, ByVal tab As TabPage, ByVal grid As DataGridView, ByVal calcButton As Button, ByVal ParamArray oxides() As Object)
+        f.tbcMinCalc.SelectedTab = tab
+        Application.DoEvents()
+        For i = 0 To oxides.Length - 1 Step 2
+            Row(grid, oxides(i)).Cells(1).Value = oxides(i + 1)
+        Next
+        calcButton.PerformClick()
+    End Sub
+
+    Function Row(ByVal grid As DataGridView, ByVal label As String) As DataGridViewRow
+        For Each r As DataGridViewRow In grid.Rows
+            If CStr(r.Cells(0).Value) = label Then Return r
+        Next
+        Throw New ArgumentException(label & " is not in " & grid.Name)
+    End Function
+
+    ' The number a result grid shows against a label.
+    Function Cell(ByVal grid As DataGridView, ByVal label As String) As Double
+        Return CDbl(Row(grid, label).Cells(1).Value)
+    End Function
+
+End Module
