@@ -333,7 +333,7 @@ Module modAmfCalc
 
         Dim sumT As Single = siT1 + pT1 + beT1 + alivT1 + tiT1 + fe3T1
 
-        ' Sc, V, Co, Ni, Zn and Mn3+ are put wholly in C with no capacity check. Only the ions
+        ' Zr, Sc, Cr, V, Co, Ni, Zn and Mn3+ are put wholly in C with no capacity check. Only the ions
         ' from Mg onward are limited to the space that remains.
         Dim scN1 As Single = sccat
         Dim vN1 As Single = vcat
@@ -341,8 +341,8 @@ Module modAmfCalc
         Dim niN1 As Single = nicatN
         Dim znN1 As Single = zncat
         Dim mn3N1 As Single = mn3catN
-        Dim zrN1 As Single
-        Dim crN1 As Single
+        Dim zrN1 As Single = zrcat
+        Dim crN1 As Single = crcat
 
         Dim mgN1 As Single
         Dim mgB1 As Single
@@ -653,6 +653,8 @@ Module modAmfCalc
         sumT1 = siT2 + pT2 + beT2 + alivT2 + tiT2 + fe3T2
 
         scN2 = sccat2
+        zrN2 = zrcat2
+        crN2 = crcat2
         vN2 = vcat2
         coN2 = cocat2
         niN2 = nicat2

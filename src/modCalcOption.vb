@@ -205,6 +205,9 @@ Module modCalcOption
             Case "Cr2O3"
                 crc = OxValue
 
+            Case "CoO"
+                coc = OxValue
+
             Case "B2O3"
                 bc = OxValue
 

@@ -1,0 +1,89 @@
+Public Class AmphiboleTests
+
+    ' Ideal tremolite Ca2Mg5Si8O22(OH)2, wt.% from its formula; the TiO2 cell is typed empty.
+    Private ReadOnly Tremolite As Object() = {"SiO2", "59,1696", "MgO", "24,8068", "CaO", "13,8059", "TiO2", ""}
+    ' Ideal cummingtonite / anthophyllite Mg7Si8O22(OH)2.
+    Private ReadOnly MgAmphibole As Object() = {"SiO2", "61,5602", "MgO", "36,1326"}
+
+    Private Sub CalcAmf(ByVal f As Form1, ByVal oxides() As Object)
+        Calc(f, f.tbHbl, f.dgvOxidesAmf, f.btnCalcAmf, oxides)
+    End Sub
+
+    <Fact>
+    Sub CalcGivesTremoliteSitesFormulaAndName()
+        WithForm(Sub(f)
+                     CalcAmf(f, Tremolite)
+                     Assert.Equal(8, Cell(f.dgvTposAmf, "Si"), 3)
+                     Assert.Equal(5, Cell(f.dgvCposAmf, "Mg"), 3)
+                     Assert.Equal(2, Cell(f.dgvBposAmf, "Ca"), 3)
+                     Assert.Equal(2, Cell(f.dgvWposAmf, "OH"), 3)
+                     Assert.Equal("97,78", f.txtSumOxAmf.Text)
+                     Assert.Equal("8,000", f.txtTsumAmf.Text)
+                     Assert.Equal("5,000", f.txtCsumAmf.Text)
+                     Assert.Equal(100, Cell(f.dgvModAmf, "XMg"), 2)
+                     Assert.Contains("Ca2,000]2,0(Mg5,000)5,0(Si8,000)8,0O22(OH2,000", f.rtbFormulaAmf.Text)
+                     Assert.Equal("OH,F,Cl амфиболы", f.lblTypAmf.Text)
+                     Assert.Equal("Ca амфиболы", f.txtGroupAmf.Text)
+                     Assert.Equal("тремолит", f.txtSortAmf.Text)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Sub CrZrAndCoReachTheCSiteAndTheTotal()
+        WithForm(Sub(f)
+                     CalcAmf(f, {"SiO2", "44,5", "TiO2", "1,5", "Al2O3", "10,5", "FeO", "14", "MnO", "0,3", "MgO", "12,5", "CaO", "11,5",
+                                 "Na2O", "1,5", "K2O", "0,8", "Cr2O3", "0,5", "ZrO2", "0,3", "CoO", "0,2"})
+                     Assert.Equal("98,10", f.txtSumOxAmf.Text)
+                     Dim si = Cell(f.dgvTposAmf, "Si")
+                     Assert.Equal(0.008884, Cell(f.dgvCposAmf, "Cr") / si, 5)
+                     Assert.Equal(0.003287, Cell(f.dgvCposAmf, "Zr") / si, 5)
+                     Assert.Equal(0.003604, Cell(f.dgvCposAmf, "Co") / si, 5)
+                     Assert.Matches("\(Ti[\d,]+Zr[\d,]+Al.*Cr[\d,]+.*Co[\d,]+", f.rtbFormulaAmf.Text)
+                     ' With Cr the largest trivalent C-site ion the name takes the хром- prefix.
+                     CalcAmf(f, {"SiO2", "41,8784", "MgO", "18,728", "CaO", "13,0285", "Cr2O3", "8,828", "Al2O3", "11,8444", "Na2O", "3,5999",
+                                 "TiO2", "0", "FeO", "0", "MnO", "0", "K2O", "0", "ZrO2", "0", "CoO", "0"})
+                     Assert.StartsWith("хром-", f.txtSortAmf.Text)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Sub LeakMethodGivesItsOwnName()
+        WithForm(Sub(f)
+                     f.optMethod2.Checked = True
+                     CalcAmf(f, Tremolite)
+                     Assert.Equal("Ca амфиболы", f.txtGroupAmf.Text)
+                     Assert.Equal("Тремолит", f.txtSortAmf.Text)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Sub CrystalSystemOptionChangesMgFeAmphiboleName()
+        WithForm(Sub(f)
+                     CalcAmf(f, MgAmphibole)
+                     Assert.Equal("Mg-Fe-Mn амфиболы", f.txtGroupAmf.Text)
+                     Assert.Equal("куммингтонит", f.txtSortAmf.Text)
+                     f.optSing2Amf.Checked = True
+                     f.btnCalcAmf.PerformClick()
+                     Assert.Equal("антофиллит", f.txtSortAmf.Text)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Sub ClearEmptiesTheTab()
+        WithForm(Sub(f)
+                     CalcAmf(f, Tremolite)
+                     Assert.True(f.btnClearAmf.Enabled)
+                     f.btnClearAmf.PerformClick()
+                     For Each grid In {f.dgvOxidesAmf, f.dgvTposAmf, f.dgvCposAmf, f.dgvBposAmf, f.dgvAposAmf, f.dgvWposAmf, f.dgvTotalAmf, f.dgvModAmf}
+                         Assert.All(grid.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Equal(0, CDbl(r.Cells(1).Value)))
+                     Next
+                     Assert.Equal("0,00", f.txtSumOxAmf.Text)
+                     Assert.Equal("0,000", f.txtTsumAmf.Text)
+                     Assert.Equal("", f.rtbFormulaAmf.Text)
+                     Assert.Equal("non", f.txtSortAmf.Text)
+                     Assert.Equal("-", f.lblTypAmf.Text)
+                     Assert.False(f.btnClearAmf.Enabled)
+                 End Sub)
+    End Sub
+
+End Class
