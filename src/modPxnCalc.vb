@@ -17,7 +17,7 @@ Module modPxnCalc
         tic = modCalcOption.tic / modCalcOption.catTi
         alc = modCalcOption.alc / modCalcOption.catAl
         crc = modCalcOption.crc / modCalcOption.catCr
-        scc = modCalcOption.csc / modCalcOption.catSc
+        scc = modCalcOption.scc / modCalcOption.catSc
         feic = modCalcOption.feic / modCalcOption.catFei
         fec = modCalcOption.fec / modCalcOption.catFe
         mn2c = modCalcOption.mn2c / modCalcOption.catMn
@@ -136,8 +136,8 @@ Module modPxnCalc
         sumM1px = alvipx + feimpx + tipx + crpx + scpx + znpx + nipx + mgm1px + fem1px + mnm1px
         sumM2px = mgm2px + fem2px + mnm2px + lipx + capx + napx
         Altotpx = alivpx + alvipx
-        ' xmgpx excludes Ca; the other three ratios include it.
-        xmgpx = mgpx / (fepx + mnpx + mgpx)
+        ' The four ratios share one denominator, so they add up to 1.
+        xmgpx = mgpx / (fepx + capx + mgpx + mnpx)
         xcapx = capx / (fepx + capx + mgpx + mnpx)
         xfepx = fepx / (fepx + capx + mgpx + mnpx)
         xmnpx = mnpx / (fepx + capx + mgpx + mnpx)
@@ -256,7 +256,7 @@ Module modPxnCalc
             End If
 
             If kp = 2 Then
-                If alvipx = 0 Or feimpx = 0 Then
+                If alvipx = 0 And feimpx = 0 Then
                     jad = 2 * napx / (capx + mgpx + fepx + 2 * napx) * 100
                     egir = 2 * napx / (capx + mgpx + fepx + 2 * napx) * 100
                     cmf = (capx + mgpx + fepx) / (capx + mgpx + fepx + 2 * napx) * 100
