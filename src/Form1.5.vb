@@ -423,6 +423,8 @@ Partial Public Class Form1
         txtIsumMic.Text = Format(0, "0.000")
         txtAsumMic.Text = Format(0, "0.000")
         txtSumMinalMic.Text = Format(0, "0.000")
+        txtSumOMic.Text = Format(0, "0")
+        txtTotalMic.Text = Format(0, "0")
         lblSingMic.Text = "-"
         lblTypeMic.Text = "-"
         txtGroupMic.Text = "non"

@@ -38,7 +38,7 @@ Friend Module modMicCalc
         nac = modCalcOption.nac / modCalcOption.catNa
         kc = modCalcOption.kc / modCalcOption.catK
         rbc = modCalcOption.rbc / modCalcOption.catRb
-        csc = modCalcOption.csc / modCalcOption.anCs
+        csc = modCalcOption.csc / modCalcOption.catCs
         lic = modCalcOption.lic / modCalcOption.catLi
         fc = modCalcOption.fc / modCalcOption.catF
         clc = modCalcOption.clc / modCalcOption.catCl
@@ -72,7 +72,7 @@ Friend Module modMicCalc
         ' With no ferric iron in the analysis and fCalcKey = 1, Fe3+ is estimated from the charge
         ' deficit. f is that deficit in half-charges, since 11 is half of 22.
         If fCalcKey = 1 And feic = 0 Then
-            f = 11 - 2 * (simc + timc) - 1.5 * (almc + crmc + vmc + bmc) - (mnmc + mgmc + camc + bamc + srmc + znmc + nimc) - fec * k - (namc - kmc - rbmc - csmc - limc) / 2
+            f = 11 - 2 * (simc + timc) - 1.5 * (almc + crmc + vmc + bmc) - (mnmc + mgmc + camc + bamc + srmc + znmc + nimc) - fec * k - (namc + kmc + rbmc + csmc + limc) / 2
             ' A negative deficit means the charges already balance, so all iron stays ferrous.
             If f < 0 Then
                 feimc = 0
@@ -175,11 +175,11 @@ Friend Module modMicCalc
         Dim prim As Single
         prim = 100 - ie
         ' sfl + est equals ie and flog + ann equals prim, so the four add up to 100. Example: ksi
-        ' = 0.2 and xmg = 0.7 give ie = 40, sfl = 12, est = 28, flog = 18 and ann = 42.
+        ' = 0.2 and xmg = 0.7 give ie = 40, sfl = 12, est = 28, flog = 42 and ann = 18.
         sfl = ie * (1 - xmg)
         est = ie * xmg
-        flog = prim * (1 - xmg)
-        ann = prim * (xmg)
+        flog = prim * xmg
+        ann = prim * (1 - xmg)
         summinmc = sfl + ann + flog + est
         ' Product of Mg and Li. ClassifyMic compares it with 0.3 to choose the taeniolite series.
         modMgLimc = mgmc * limc
