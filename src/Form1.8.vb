@@ -7,6 +7,7 @@ Partial Public Class Form1
     ''' ArgumentOutOfRangeException partway through, leaving a partial formula in the box.
     ''' </summary>
     Private Sub ShowFormulaGrt()
+        rtbFormulaGrt.Clear()
 
         ' Opening brackets go through ShowElement with amount 0.0 and 0 as the fourth argument.
         ' The matching closing bracket carries the site total with frmSum.

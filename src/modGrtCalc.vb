@@ -478,11 +478,10 @@ Module modGrtCalc
             gross = xcagr * apfual / (apfual + apfufe3 + apfucr) * 100
             uvar = xcagr * apfucr / (apfual + apfufe3 + apfucr) * 100
             summingr = pyr + alm + spess + andr + gross + uvar
-            ' These are linear mixes over pyr, alm, spess and gross only; pure pyrope (pyr 100)
-            ' gives 1.714 and 11.459. Andradite and uvarovite add nothing, so the weights fall
-            ' short of 100 when they are present.
-            nggr = (pyr * 1.714 + alm * 1.83 + spess * 1.8 + gross * 1.734) / 100
-            a0gr = (pyr * 11.459 + alm * 11.526 + spess * 11.621 + gross * 11.851) / 100
+            ' These are linear mixes over the six end members; pure pyrope (pyr 100) gives 1.714
+            ' and 11.459.
+            nggr = (pyr * 1.714 + alm * 1.83 + spess * 1.8 + gross * 1.734 + andr * 1.887 + uvar * 1.865) / 100
+            a0gr = (pyr * 11.459 + alm * 11.526 + spess * 11.621 + gross * 11.851 + andr * 12.048 + uvar * 11.999) / 100
         Catch ex As Exception
         End Try
     End Sub
