@@ -108,6 +108,7 @@ Partial Public Class Form1
     ''' Writes feldspar as [P1](P2) followed by O. The P1 and P2 grids need at least 8 and 4 rows.
     ''' </summary>
     Private Sub ShowFormulaFs()
+        rtbFormulaFs.Clear()
 
         ShowElement(rtbFormulaFs, "[", 0.0, 0, "-")
         Dim P1Sum As Single
