@@ -105,8 +105,7 @@ Partial Public Class Form1
 
         ShowResultsAny()
 
-        ' Only this tab empties its formula box before writing. The "any mineral" path also has no
-        ' classification step.
+        ' The "any mineral" path has no classification step.
         rtbFormulaAny.Clear()
         ShowFormulaAny()
 
