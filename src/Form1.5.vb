@@ -119,6 +119,7 @@ Partial Public Class Form1
 
         txtSumOxAny.Text = Format(0, "0")
         txtSumKf.Text = Format(0, "0")
+        txtSumOx.Text = Format(0, "0")
         txtDeltaOAny.Text = Format(0, "0")
         txtSumOxCorrAny.Text = Format(0, "0")
         rtbFormulaAny.Clear()

@@ -36,6 +36,10 @@ Module modAnyCalc
         Dim faktorOany, faktorCatAny As Single
         Dim ferr2 As Single
 
+        deltaO = -(modCalcOption.fc * modCalcOption.xF + modCalcOption.clc * modCalcOption.xCl)
+
+        SumOxCorr = modCalcOption.totalc + deltaO
+
         ' CalcKey 0 scales to nmbo oxygens and 1 scales to ncat cations. For any other value
         ' neither branch runs, and the cation fields keep the values of the previous call.
         If CalcKey = 0 Then 'Calculation Method All Cation per Oxigen
@@ -50,10 +54,6 @@ Module modAnyCalc
                          modCalcOption.src / modCalcOption.anSr + modCalcOption.nac / modCalcOption.anNa + modCalcOption.kc / modCalcOption.anK + _
                          modCalcOption.pc / modCalcOption.anP + modCalcOption.co2c / modCalcOption.anCO2 + modCalcOption.sc / modCalcOption.anSO3 + _
                          modCalcOption.ohc / modCalcOption.anHO + modCalcOption.fc / modCalcOption.anF + modCalcOption.clc / modCalcOption.anCl
-            deltaO = -(modCalcOption.fc * modCalcOption.xF + modCalcOption.clc * modCalcOption.xCl)
-
-            SumOxCorr = modCalcOption.totalc + deltaO
-
             'Calc Mol Ox koef in mol Oxigen
             faktorOany = nmbo / faktorOany 'Faktor Koef
 

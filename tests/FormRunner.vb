@@ -20,6 +20,9 @@ Friend Module FormRunner
     End Sub
 
     Sub WithForm(ByVal test As Action(Of Form1))
+        ' The option fields live in modules and only the option controls' events set them; a new
+        ' program starts with them at 0, so each form here does too.
+        CalcKey = 0 : DroopKey = 0 : fCalcKey = 0 : SngFs = 0
         OnStaThread(Sub()
                         Using f As New Form1()
                             f.Show()
