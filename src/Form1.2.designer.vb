@@ -314,6 +314,7 @@ Partial Class Form1
         Me.dgvOxidesAmf.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle74
         Me.dgvOxidesAmf.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvOxidesAmf.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmOxName, Me.clmOxValue})
+        Me.dgvOxidesAmf.ContextMenuStrip = Me.cmnuEditData
         Me.dgvOxidesAmf.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesAmf.Name = "dgvOxidesAmf"
         Me.dgvOxidesAmf.RowHeadersVisible = False

@@ -75,6 +75,7 @@ Partial Public Class Form1
         Me.dgvOxidesMic.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.dgvOxidesMic.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvOxidesMic.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn17, Me.DataGridViewTextBoxColumn18})
+        Me.dgvOxidesMic.ContextMenuStrip = Me.cmnuEditData
         Me.dgvOxidesMic.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesMic.Name = "dgvOxidesMic"
         Me.dgvOxidesMic.RowHeadersVisible = False
@@ -861,6 +862,7 @@ Partial Public Class Form1
         Me.dgvOxidesGrt.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle25
         Me.dgvOxidesGrt.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvOxidesGrt.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn19, Me.DataGridViewTextBoxColumn20})
+        Me.dgvOxidesGrt.ContextMenuStrip = Me.cmnuEditData
         Me.dgvOxidesGrt.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesGrt.Name = "dgvOxidesGrt"
         Me.dgvOxidesGrt.RowHeadersVisible = False

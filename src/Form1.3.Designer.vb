@@ -163,6 +163,7 @@ Partial Class Form1
         Me.dgvOxidesPxn.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle16
         Me.dgvOxidesPxn.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvOxidesPxn.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2})
+        Me.dgvOxidesPxn.ContextMenuStrip = Me.cmnuEditData
         Me.dgvOxidesPxn.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesPxn.Name = "dgvOxidesPxn"
         Me.dgvOxidesPxn.RowHeadersVisible = False

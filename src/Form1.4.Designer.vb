@@ -541,6 +541,7 @@ Partial Class Form1
         Me.dgvOxidesFs.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle95
         Me.dgvOxidesFs.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvOxidesFs.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn21, Me.DataGridViewTextBoxColumn22})
+        Me.dgvOxidesFs.ContextMenuStrip = Me.cmnuEditData
         Me.dgvOxidesFs.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesFs.Name = "dgvOxidesFs"
         Me.dgvOxidesFs.RowHeadersVisible = False

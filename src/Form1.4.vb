@@ -14,8 +14,10 @@ Partial Public Class Form1
         If CurDgv.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
             ' SetDataObject throws ExternalException when another process holds the clipboard; the
             ' user is asked to retry instead of the handler failing.
+            ' Only the text is put there: under Mono the grid's other formats (Csv, HTML) make a later
+            ' paste from another program throw SerializationException.
             Try
-                Clipboard.SetDataObject(CurDgv.GetClipboardContent())
+                Clipboard.SetDataObject(CurDgv.GetClipboardContent().GetText())
             Catch ec As System.Runtime.InteropServices.ExternalException
                 strMsg = "The Clipboard could not be accessed. Please try again."
                 MessageBox.Show(strMsg, "PetroExplorer", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -34,8 +36,12 @@ Partial Public Class Form1
             Exit Sub
         Else
             ' Stored as RTF so the formatting of the result text survives pasting into other
-            ' editors.
-            Clipboard.SetText(tmprtf, TextDataFormat.Rtf)
+            ' editors, and as plain text for those that take no RTF. Without conversion, so that no
+            ' System.String format trips Mono as above.
+            Dim data As New DataObject()
+            data.SetData(DataFormats.Rtf, False, tmprtf)
+            data.SetData(DataFormats.Text, False, CurRtb.Text)
+            Clipboard.SetDataObject(data, True)
         End If
 
     End Sub
@@ -75,6 +81,8 @@ Partial Public Class Form1
             Exit Sub
         End If
 
+        ' A cell still being edited would write its editor's text back over the pasted value.
+        CurDgv.EndEdit()
         iUbound = strarr.GetUpperBound(0)
         For k = 0 To iUbound
             ' Entries already contain no CR or LF, so this only skips empty lines.

@@ -189,6 +189,7 @@ Partial Class Form1
         Me.dgvOxidesAny.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle139
         Me.dgvOxidesAny.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvOxidesAny.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn23, Me.DataGridViewTextBoxColumn24})
+        Me.dgvOxidesAny.ContextMenuStrip = Me.cmnuEditData
         Me.dgvOxidesAny.Location = New System.Drawing.Point(6, 19)
         Me.dgvOxidesAny.Name = "dgvOxidesAny"
         Me.dgvOxidesAny.RowHeadersVisible = False

@@ -49,6 +49,16 @@ Friend Module FormRunner
         Throw New ArgumentException(label & " is not in " & grid.Name)
     End Function
 
+    ' Raises a control's own event as a mouse action would, e.g. OnCellClick or OnMouseEnter.
+    Sub Raise(ByVal control As Control, ByVal onEvent As String, ByVal args As EventArgs)
+        control.GetType().GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {args})
+    End Sub
+
+    Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(column)
+        Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(column, row))
+    End Sub
+
     ' The number a result grid shows against a label.
     Function Cell(ByVal grid As DataGridView, ByVal label As String) As Double
         Return CDbl(Row(grid, label).Cells(1).Value)
