@@ -74,9 +74,7 @@ Public Class AmphiboleTests
                      CalcAmf(f, Tremolite)
                      Assert.True(f.btnClearAmf.Enabled)
                      f.btnClearAmf.PerformClick()
-                     For Each grid In {f.dgvOxidesAmf, f.dgvTposAmf, f.dgvCposAmf, f.dgvBposAmf, f.dgvAposAmf, f.dgvWposAmf, f.dgvTotalAmf, f.dgvModAmf}
-                         Assert.All(grid.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Equal(0, CDbl(r.Cells(1).Value)))
-                     Next
+                     AssertEmptied(f.dgvOxidesAmf, f.dgvTposAmf, f.dgvCposAmf, f.dgvBposAmf, f.dgvAposAmf, f.dgvWposAmf, f.dgvTotalAmf, f.dgvModAmf)
                      Assert.Equal("0,00", f.txtSumOxAmf.Text)
                      Assert.Equal("0,000", f.txtTsumAmf.Text)
                      Assert.Equal("", f.rtbFormulaAmf.Text)

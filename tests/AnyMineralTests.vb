@@ -56,9 +56,7 @@ Public Class AnyMineralTests
                      f.txtAnCalc.Text = "4"
                      CalcAny(f, {"SiO2", "42,7063", "MgO", "57,2937", "F", "1"})
                      f.btnClearAny.PerformClick()
-                     For Each grid In {f.dgvOxidesAny, f.dgvFormUnits, f.dgvModAny}
-                         Assert.All(grid.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Equal(0, CDbl(r.Cells(1).Value)))
-                     Next
+                     AssertEmptied(f.dgvOxidesAny, f.dgvFormUnits, f.dgvModAny)
                      For Each box In {f.txtSumOxAny, f.txtSumKf, f.txtSumOx, f.txtDeltaOAny, f.txtSumOxCorrAny}
                          Assert.Equal("0", box.Text)
                      Next

@@ -45,9 +45,7 @@ Public Class FeldsparTests
         WithForm(Sub(f)
                      CalcFs(f, KFeldspar)
                      f.btnClearFs.PerformClick()
-                     For Each grid In {f.dgvOxidesFs, f.dgvP1posFs, f.dgvP2posFs, f.dgvMinalFs, f.dgvModFs}
-                         Assert.All(grid.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Equal(0, CDbl(r.Cells(1).Value)))
-                     Next
+                     AssertEmptied(f.dgvOxidesFs, f.dgvP1posFs, f.dgvP2posFs, f.dgvMinalFs, f.dgvModFs)
                      Assert.Equal("0,00", f.txtSumOxFs.Text)
                      Assert.Equal("0,000", f.txtP1sumFs.Text)
                      Assert.Equal("", f.rtbFormulaFs.Text)

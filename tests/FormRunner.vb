@@ -59,6 +59,13 @@ Friend Module FormRunner
         Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(column, row))
     End Sub
 
+    ' Every value cell of the grids reads 0, as Clear leaves them.
+    Sub AssertEmptied(ByVal ParamArray grids() As DataGridView)
+        For Each grid In grids
+            Assert.All(grid.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Equal(0, CDbl(r.Cells(1).Value)))
+        Next
+    End Sub
+
     ' The number a result grid shows against a label.
     Function Cell(ByVal grid As DataGridView, ByVal label As String) As Double
         Return CDbl(Row(grid, label).Cells(1).Value)

@@ -49,9 +49,7 @@ Public Class GarnetTests
         WithForm(Sub(f)
                      CalcGrt(f, Pyrope)
                      f.btnClearGrt.PerformClick()
-                     For Each grid In {f.dgvOxidesGrt, f.dgvPosXGrt, f.dgvPosYGrt, f.dgvPosZGrt, f.dgvPosFGrt, f.dgvMinalGrt, f.dgvModGrt, f.dgvParamGrt}
-                         Assert.All(grid.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Equal(0, CDbl(r.Cells(1).Value)))
-                     Next
+                     AssertEmptied(f.dgvOxidesGrt, f.dgvPosXGrt, f.dgvPosYGrt, f.dgvPosZGrt, f.dgvPosFGrt, f.dgvMinalGrt, f.dgvModGrt, f.dgvParamGrt)
                      Assert.Equal("0,00", f.txtSumOxGrt.Text)
                      Assert.Equal("0,000", f.txtXsumGrt.Text)
                      Assert.Equal("0", f.txtTotalGrt.Text)

@@ -65,9 +65,7 @@ Public Class MicaTests
                      CalcMic(f, {"SiO2", "43,1992", "MgO", "28,9779", "Al2O3", "12,218", "K2O", "11,2874", "F", "2"})
                      Assert.Equal("-0,84", f.txtSumOMic.Text)
                      f.btnClearMic.PerformClick()
-                     For Each grid In {f.dgvOxidesMic, f.dgvTposMic, f.dgvMposMic, f.dgvIposMic, f.dgvAposMic, f.dgvMinalMic, f.dgvModMic}
-                         Assert.All(grid.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Equal(0, CDbl(r.Cells(1).Value)))
-                     Next
+                     AssertEmptied(f.dgvOxidesMic, f.dgvTposMic, f.dgvMposMic, f.dgvIposMic, f.dgvAposMic, f.dgvMinalMic, f.dgvModMic)
                      Assert.Equal("0,00", f.txtSumOxMic.Text)
                      Assert.Equal("0", f.txtSumOMic.Text)
                      Assert.Equal("0", f.txtTotalMic.Text)

@@ -59,9 +59,7 @@ Public Class PyroxeneTests
         WithForm(Sub(f)
                      CalcPxn(f, Diopside)
                      f.btnClearPxn.PerformClick()
-                     For Each grid In {f.dgvOxidesPxn, f.dgvTposPxn, f.dgvM1posPxn, f.dgvM2posPxn, f.dgvMinalPxn, f.dgvModPxn, f.dgvIndPxn}
-                         Assert.All(grid.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Equal(0, CDbl(r.Cells(1).Value)))
-                     Next
+                     AssertEmptied(f.dgvOxidesPxn, f.dgvTposPxn, f.dgvM1posPxn, f.dgvM2posPxn, f.dgvMinalPxn, f.dgvModPxn, f.dgvIndPxn)
                      Assert.Equal("0,00", f.txtSumOxPxn.Text)
                      Assert.Equal("0,000", f.txtM1sumPxn.Text)
                      Assert.Equal("", f.rtbFormulaPxn.Text)
