@@ -333,8 +333,8 @@ Module modAmfCalc
 
         Dim sumT As Single = siT1 + pT1 + beT1 + alivT1 + tiT1 + fe3T1
 
-        ' Zr, Sc, Cr, V, Co, Ni, Zn and Mn3+ are put wholly in C with no capacity check. Only the ions
-        ' from Mg onward are limited to the space that remains.
+        ' Zr, Sc, Cr, V, Co, Ni, Zn and Mn3+ are put wholly in C with no capacity check. Only the
+        ' ions from Mg onward are limited to the space that remains.
         Dim scN1 As Single = sccat
         Dim vN1 As Single = vcat
         Dim coN1 As Single = cocatN
