@@ -1,7 +1,7 @@
 Public Class AmphiboleTests
 
     ' Ideal tremolite Ca2Mg5Si8O22(OH)2, wt.% from its formula; the TiO2 cell is typed empty.
-    Private ReadOnly Tremolite As Object() = {"SiO2", "59,1696", "MgO", "24,8068", "CaO", "13,8059", "TiO2", ""}
+    Friend Shared ReadOnly Tremolite As Object() = {"SiO2", "59,1696", "MgO", "24,8068", "CaO", "13,8059", "TiO2", ""}
     ' Ideal cummingtonite / anthophyllite Mg7Si8O22(OH)2.
     Private ReadOnly MgAmphibole As Object() = {"SiO2", "61,5602", "MgO", "36,1326"}
 

@@ -39,7 +39,7 @@ Public Class ClipboardTests
     <Fact>
     Sub CopyPutsTheFormulaOnTheClipboardAsRtfAndText()
         WithForm(Sub(f)
-                     Calc(f, f.tbHbl, f.dgvOxidesAmf, f.btnCalcAmf, "SiO2", "59,1696", "MgO", "24,8068", "CaO", "13,8059")
+                     Calc(f, f.tbHbl, f.dgvOxidesAmf, f.btnCalcAmf, AmphiboleTests.Tremolite)
                      Raise(f.rtbFormulaAmf, "OnMouseEnter", EventArgs.Empty)
                      f.itmCopyToBuff.PerformClick()
                      Assert.Equal(f.rtbFormulaAmf.Text, Clipboard.GetText())
@@ -52,7 +52,7 @@ Public Class ClipboardTests
         WithForm(Sub(f)
                      f.nudElement.Value = 1
                      f.nudSumPoz.Value = 3
-                     Calc(f, f.tbHbl, f.dgvOxidesAmf, f.btnCalcAmf, "SiO2", "59,1696", "MgO", "24,8068", "CaO", "13,8059")
+                     Calc(f, f.tbHbl, f.dgvOxidesAmf, f.btnCalcAmf, AmphiboleTests.Tremolite)
                      Assert.Contains("(Mg5,0)5,000(Si8,0)8,000O22", f.rtbFormulaAmf.Text)
                  End Sub)
     End Sub
