@@ -104,9 +104,9 @@ Partial Public Class Form1
         Dim modIndex As Integer
 
         For elIndex = 0 To dgvOxidesAny.RowCount - 1
-            ' Cleared cells get the number 0, which the next Accept reads back as "0" through the
-            ' String conversion.
-            dgvOxidesAny.Rows(elIndex).Cells(1).Value = 0
+            ' Cleared cells get the text "0", which the next Accept reads as 0. Typed and pasted
+            ' values are text too; a number here would make Mono parse the next edit as Int32.
+            dgvOxidesAny.Rows(elIndex).Cells(1).Value = "0"
         Next
 
         For sosIndex = 0 To dgvFormUnits.RowCount - 1
@@ -174,7 +174,7 @@ Partial Public Class Form1
         Dim modIndex As Integer
 
         For elIndex = 0 To dgvOxidesAmf.RowCount - 1
-            dgvOxidesAmf.Rows(elIndex).Cells(1).Value = 0
+            dgvOxidesAmf.Rows(elIndex).Cells(1).Value = "0"
         Next
 
         For aIndex = 0 To dgvAposAmf.RowCount - 1
@@ -266,7 +266,7 @@ Partial Public Class Form1
         Dim indIndex As Integer
 
         For elIndex = 0 To dgvOxidesPxn.RowCount - 1
-            dgvOxidesPxn.Rows(elIndex).Cells(1).Value = 0
+            dgvOxidesPxn.Rows(elIndex).Cells(1).Value = "0"
         Next
 
         For tIndex = 0 To dgvTposPxn.RowCount - 1
@@ -391,7 +391,7 @@ Partial Public Class Form1
         Dim modIndex As Integer
 
         For elIndex = 0 To dgvOxidesMic.RowCount - 1
-            dgvOxidesMic.Rows(elIndex).Cells(1).Value = 0
+            dgvOxidesMic.Rows(elIndex).Cells(1).Value = "0"
         Next
 
         For tIndex = 0 To dgvTposMic.RowCount - 1
@@ -491,7 +491,7 @@ Partial Public Class Form1
         Dim paIndex As Integer
 
         For elIndex = 0 To dgvOxidesGrt.RowCount - 1
-            dgvOxidesGrt.Rows(elIndex).Cells(1).Value = 0
+            dgvOxidesGrt.Rows(elIndex).Cells(1).Value = "0"
         Next
 
         For xIndex = 0 To dgvPosXGrt.RowCount - 1
@@ -579,7 +579,7 @@ Partial Public Class Form1
         Dim modIndex As Integer
 
         For elIndex = 0 To dgvOxidesFs.RowCount - 1
-            dgvOxidesFs.Rows(elIndex).Cells(1).Value = 0
+            dgvOxidesFs.Rows(elIndex).Cells(1).Value = "0"
         Next
 
         For p1Index = 0 To dgvP1posFs.RowCount - 1

@@ -81,6 +81,13 @@ Public Class AmphiboleTests
                      Assert.Equal("non", f.txtSortAmf.Text)
                      Assert.Equal("-", f.lblTypAmf.Text)
                      Assert.False(f.btnClearAmf.Enabled)
+                     ' A decimal typed into a cleared cell is read by the next Calc.
+                     f.dgvOxidesAmf.CurrentCell = Row(f.dgvOxidesAmf, "TiO2").Cells(1)
+                     f.dgvOxidesAmf.BeginEdit(True)
+                     f.dgvOxidesAmf.EditingControl.Text = "45,2"
+                     f.dgvOxidesAmf.EndEdit()
+                     f.btnCalcAmf.PerformClick()
+                     Assert.Equal("45,20", f.txtSumOxAmf.Text)
                  End Sub)
     End Sub
 

@@ -21,9 +21,10 @@ Public Class ClipboardTests
     End Sub
 
     <Fact>
-    Sub PasteWritesAColumnFromTheClickedCellDownEvenWhileItIsEdited()
+    Sub PasteWritesAColumnFromTheClickedCellDownEvenWhileItIsEditedAfterClear()
         WithForm(Sub(f)
-                     f.tbcMinCalc.SelectedTab = f.tbPxn
+                     Calc(f, f.tbPxn, f.dgvOxidesPxn, f.btnCalcPxn, "SiO2", "50")
+                     f.btnClearPxn.PerformClick()
                      Clipboard.SetText("12.5" & vbCrLf & "3,1" & vbCrLf)
                      ClickCell(f.dgvOxidesPxn, 1, 1)
                      ' Under Mono the right click that opens the menu starts editing the cell.
