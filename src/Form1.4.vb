@@ -63,7 +63,10 @@ Partial Public Class Form1
         Dim k2 As Integer
 
         Dim ido As IDataObject = Clipboard.GetDataObject
+        ' An empty clipboard, or one with no text such as an image, gives nothing to paste.
+        If ido Is Nothing Then Exit Sub
         DataStr = ido.GetData(DataFormats.Text)
+        If DataStr Is Nothing Then Exit Sub
 
         ' Splitting on CR and LF separately turns each Windows line break into an empty entry,
         ' which the blank check below skips. For "12.5" CR LF "3.1" this gives "12.5", "", "3.1",
@@ -76,8 +79,9 @@ Partial Public Class Form1
         iRow = SelRow
         iCol = SelCol
 
-        ' Column 0 holds the oxide labels, so a paste starting there is ignored.
-        If iCol = 0 Then
+        ' Column 0 holds the oxide labels, so a paste starting there is ignored, and so is one
+        ' whose row, clicked in a longer grid, lies below this one.
+        If iCol = 0 OrElse iRow > CurDgv.RowCount - 1 Then
             Exit Sub
         End If
 

@@ -58,4 +58,22 @@ Public Class ClipboardTests
                  End Sub)
     End Sub
 
+    <Fact>
+    Sub PasteLeavesTheGridWithNoTextOnTheClipboardOrAStartRowBelowIt()
+        WithForm(Sub(f)
+                     f.tbcMinCalc.SelectedTab = f.tbPxn
+                     ClickCell(f.dgvOxidesPxn, 0, 1)
+                     Clipboard.Clear()
+                     f.itmPasteData.PerformClick()
+                     Clipboard.SetImage(New Drawing.Bitmap(2, 2))
+                     f.itmPasteData.PerformClick()
+                     ' A low row clicked in the amphibole grid, then the shorter pyroxene grid under the mouse.
+                     Clipboard.SetText("1,5")
+                     ClickCell(f.dgvOxidesAmf, 25, 1)
+                     Raise(f.dgvOxidesPxn, "OnCellMouseMove", New DataGridViewCellMouseEventArgs(1, 0, 0, 0, New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0)))
+                     f.itmPasteData.PerformClick()
+                     Assert.All(f.dgvOxidesPxn.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Null(r.Cells(1).Value))
+                 End Sub)
+    End Sub
+
 End Class
