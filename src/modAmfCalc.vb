@@ -304,7 +304,8 @@ Module modAmfCalc
 
         ' When no Fe2O3 is entered, Fe3+ is estimated from the oxygen shortfall below 23. Each
         ' Fe2+ turned into Fe3+ adds half an oxygen, so Fe3+ = 2 × the shortfall. For example,
-        ' sum = 22.8 gives feicat = 0.4. A sum at or above 23 gives no Fe3+.
+        ' sum = 22.8 gives feicat = 0.4. A sum at or above 23 gives no Fe3+. Either way fecat is
+        ' then the Fe2+ alone.
         If feic = 0 Then
             If 23 - sum > 0 Then
                 feicat = (23 - sum) * 2
@@ -314,7 +315,7 @@ Module modAmfCalc
             End If
         End If
 
-        Dim fe2cat As Single = fecat - feicat
+        Dim fe2cat As Single = fecat
 
         Dim fe3T1 As Single
         Dim fe3N1 As Single
@@ -624,16 +625,18 @@ Module modAmfCalc
         End If
 
         ' The Fe3+ estimate is repeated on the rescaled sum, but only when Fe2O3 was not
-        ' entered. When it was entered, feicat2 is simply the scaled measured value.
+        ' entered. sum2 already counts the first-pass Fe3+ as FeO1.5, so the iron's oxygen as FeO
+        ' alone is sum2 - feicat2 / 2. When Fe2O3 was entered, feicat2 is simply the scaled
+        ' measured value. Fe2+ is the scaled total iron less feicat2.
         If feic = 0 Then
-            If 23 - sum2 > 0 Then
-                feicat2 = (23 - sum2) * 2
+            If 23 - sum2 + feicat2 / 2 > 0 Then
+                feicat2 = (23 - sum2) * 2 + feicat2
             Else
                 feicat2 = 0
             End If
         End If
 
-        Dim fe2cat2 As Single = fecat2 - feicat2
+        Dim fe2cat2 As Single = fecat2 + feicat * coef2 - feicat2
 
         If 8 - siT2 - pT2 - beT2 - alivT2 - tiT2 > 0 Then
             fe3T2 = 8 - siT2 - pT2 - beT2 - alivT2 - tiT2
@@ -788,8 +791,8 @@ Module modAmfCalc
 
         ' Charge-weighted cation total: valence 5 for P, 4 for Si, Ti and Zr, 3 for the R3+
         ' ions, 2 for the divalent ions and 1 for the alkalis, plus ohW. Total iron is split
-        ' here into feicat2 as trivalent and fecat2 as divalent.
-        ZarTot = 5 * pcat2 + 4 * (sicat2 + ticat2 + zrcat2) + 3 * (alcat2 + sccat2 + vcat2 + crcat2 + feicat2 + mn3cat2) + 2 * (fecat2 + mn2cat2 + cocat2 + nicat2 + zncat2 + becat2 + mgcat2 + cacat2 + srcat2 + pbcat2) + 1 * (nacat2 + kcat2 + licat2) + ohW
+        ' here into feicat2 as trivalent and fe2cat2 as divalent.
+        ZarTot = 5 * pcat2 + 4 * (sicat2 + ticat2 + zrcat2) + 3 * (alcat2 + sccat2 + vcat2 + crcat2 + feicat2 + mn3cat2) + 2 * (fe2cat2 + mn2cat2 + cocat2 + nicat2 + zncat2 + becat2 + mgcat2 + cacat2 + srcat2 + pbcat2) + 1 * (nacat2 + kcat2 + licat2) + ohW
 
         ' This ratio uses the raw wt% inputs, not cations. It is 0 when MgO is 0.
         If mgc > 0 Then
@@ -993,8 +996,8 @@ Module modAmfCalc
             ZvVIII = 0
         End If
 
-        ' The group is the sum of the flags. Only a sum of 1 to 8 sets AmfGroupName. Any other
-        ' sum, including 0 when no flag is set, leaves AmfGroupName as it was and Amfsn empty.
+        ' The group is the sum of the flags. Any sum other than 1 to 8, including 0 when no flag
+        ' is set, leaves AmfGroupName and Amfsn empty.
         Dim group As Int32
         group = ZvI + ZvII + ZvIII + ZvIV + ZvV + ZvVI + ZvVII + ZvVIII
         Select Case group
@@ -1014,6 +1017,8 @@ Module modAmfCalc
                 AmfGroupName = "Li-(Mg-Fe-Mn) амфиболы"
             Case Is = 8
                 AmfGroupName = "Li-Ca амфиболы"
+            Case Else
+                AmfGroupName = ""
         End Select
         ' Stays empty if no branch below names the species. The prefixes are then prepended to
         ' an empty name.
@@ -1215,6 +1220,7 @@ Module modAmfCalc
                         End If
                     Else : Amfsn = "rootname7"
                     End If
+                Else
                     If ctC > 1.5 Then
                         Amfsn = "rootname10"
                     Else : Amfsn = "rootname9"
@@ -1229,6 +1235,7 @@ Module modAmfCalc
                         End If
                     Else : Amfsn = "new: Fe-rootname7"
                     End If
+                Else
                     If ctC > 1.5 Then
                         Amfsn = "new: Fe-rootname10"
                     Else : Amfsn = "new: Fe-rootname9"
@@ -1243,6 +1250,7 @@ Module modAmfCalc
                         End If
                     Else : Amfsn = "rootname13"
                     End If
+                Else
                     If ctC > 1.5 Then
                         Amfsn = "rootname15"
                     Else : Amfsn = "rootname14"
@@ -1261,6 +1269,7 @@ Module modAmfCalc
                     End If
                 Else : Amfsn = "rootname18"
                 End If
+            Else
                 If ctC > 1.5 Then
                     Amfsn = "rootname21"
                 Else : Amfsn = "rootname20"
@@ -1277,6 +1286,7 @@ Module modAmfCalc
                     End If
                 Else : Amfsn = "rootname23"
                 End If
+            Else
                 If ctC > 1.5 Then
                     Amfsn = "rootname26"
                 Else : Amfsn = "rootname25"

@@ -91,4 +91,35 @@ Public Class AmphiboleTests
                  End Sub)
     End Sub
 
+    <Fact>
+    Sub IronIsSplitOnceAndNoneIsLost()
+        WithForm(Sub(f)
+                     ' Ca2(Mg3Fe2+Fe3+Al)(Si7Al)O22(OH)2 with both iron oxides entered: FeO stays Fe2+.
+                     CalcAmf(f, {"SiO2", "49,1155", "Al2O3", "5,9534", "Fe2O3", "9,324", "FeO", "8,39", "MgO", "14,1199", "CaO", "13,0972"})
+                     Assert.Equal(1, Cell(f.dgvTotalAmf, "Fe2+(tot)"), 3)
+                     Assert.Equal(1, Cell(f.dgvTotalAmf, "Fe3+(tot)"), 3)
+                     ' The same iron as FeO alone: the estimated Fe3+ carries three charges, not five.
+                     CalcAmf(f, {"SiO2", "49,5785", "Al2O3", "6,0095", "Fe2O3", "0", "FeO", "16,9383", "MgO", "14,2531", "CaO", "13,2206"})
+                     Assert.Equal(48, Cell(f.dgvTotalAmf, "SumZ"), 3)
+                     ' With H2O the first pass estimates Fe3+ too: it leaves the iron once, and the second pass adds to it.
+                     CalcAmf(f, {"SiO2", "48,5475", "Al2O3", "5,8846", "FeO", "16,5861", "MgO", "13,9567", "CaO", "12,9457", "H2O+", "2,0795"})
+                     Assert.Equal(7.0745, Cell(f.dgvTposAmf, "Si"), 3)
+                     Assert.Equal(0.5213, Cell(f.dgvTotalAmf, "Fe3+(tot)"), 3)
+                     Assert.Equal(1.5, Cell(f.dgvTotalAmf, "Fe2+(tot)"), 3)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Sub LiCaAmphiboleNameFollowsTheASite()
+        WithForm(Sub(f)
+                     ' B Li Ca, C Mg4 Al, T Si8: the A site is empty.
+                     CalcAmf(f, {"SiO2", "62,9245", "Al2O3", "6,6738", "MgO", "21,1048", "CaO", "7,341", "Li2O", "1,9559"})
+                     Assert.Equal("Li-Ca амфиболы", f.txtGroupAmf.Text)
+                     Assert.Equal("rootname22", f.txtSortAmf.Text)
+                     ' T Si7 Al and Na in A.
+                     CalcAmf(f, {"SiO2", "53,5254", "Al2O3", "12,9759", "MgO", "20,517", "CaO", "7,1366", "Li2O", "1,9014", "Na2O", "3,9438"})
+                     Assert.Equal("rootname25", f.txtSortAmf.Text)
+                 End Sub)
+    End Sub
+
 End Class
