@@ -165,6 +165,8 @@ Module modAnyCalc
                     anycr = anycr * (ncat / tsum) : anymn = anymn * (ncat / tsum) : anymg = anymg * (ncat / tsum)
                     anyfe = anyfe * (ncat / tsum) : anyfei = anyfei * (ncat / tsum)
                     anyca = anyca * (ncat / tsum) : anyna = anyna * (ncat / tsum) : anyk = anyk * (ncat / tsum)
+                    anyzn = anyzn * (ncat / tsum) : anyni = anyni * (ncat / tsum) : anyba = anyba * (ncat / tsum) : anysr = anysr * (ncat / tsum)
+                    anyp = anyp * (ncat / tsum) : anyco2 = anyco2 * (ncat / tsum) : anys = anys * (ncat / tsum)
 
                     ' When the computed Fe3+ reaches or exceeds all iron, all iron becomes Fe3+
                     ' and Fe2+ is zero.
@@ -222,7 +224,10 @@ Module modAnyCalc
         sumOany = NAnysi + NAnyti + NAnyal + NAnycr + NAnyfei + NAnyfe + NAnyzn + NAnyni + _
                  NAnymn + NAnymg + NAnyca + NAnyba + NAnysr + NAnyna + NAnyk + NAnyp + _
                  NAnyco2 + NAnyso3 + NAnyf + NAnycl + NAnyoh
-        anyo = sumOany + deltaO
+        ' sumOany counts each F and Cl as an anion beside the oxides' oxygen and half an O for
+        ' each H, and that oxygen still holds the half O that each F, Cl and OH replaces. So the O
+        ' outside F, Cl and OH is sumOany less OH and 1.5 per F and Cl.
+        anyo = sumOany - anyoh - 1.5 * (anyf + anycl)
 
         ' Hitung Kation Xmg, Xca, xFe, Xmn, ...
         xmgAny = anymg / (anyfe + anyca + anymg + anymn)

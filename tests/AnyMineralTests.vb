@@ -65,4 +65,35 @@ Public Class AnyMineralTests
                  End Sub)
     End Sub
 
+    <Fact>
+    Sub DroopScalesEveryCationToTheCationSum()
+        ' ZnFe2O4 given as ZnO and FeO.
+        WithForm(Sub(f)
+                     f.txtAnCalc.Text = "4"
+                     f.txtCatCalc.Text = "3"
+                     f.cbxCalcFe3.Checked = True
+                     CalcAny(f, {"ZnO", "36,1599", "FeO", "63,8401"})
+                     Assert.Equal(1, Cell(f.dgvFormUnits, "Zn"), 3)
+                     Assert.Equal(2, Cell(f.dgvFormUnits, "Fe3+"), 3)
+                     Assert.Equal(0, Cell(f.dgvFormUnits, "Fe2+"), 3)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Sub OxygenLeavesOutFClAndOH()
+        WithForm(Sub(f)
+                     ' Fluorapatite Ca5(PO4)3F: 12 O and 1 F on the oxides' 13,5 oxygens.
+                     f.txtAnCalc.Text = "13,5"
+                     CalcAny(f, {"CaO", "54,7308", "P2O5", "41,5608", "F", "3,7084"})
+                     Assert.Equal(5, Cell(f.dgvFormUnits, "Ca"), 3)
+                     Assert.Equal(1, Cell(f.dgvFormUnits, "F"), 3)
+                     Assert.Equal(12, Cell(f.dgvFormUnits, "O"), 3)
+                     ' Talc Mg3Si4O10(OH)2 on 12 oxygens with its water.
+                     f.txtAnCalc.Text = "12"
+                     CalcAny(f, {"CaO", "0", "P2O5", "0", "F", "0", "SiO2", "63,3691", "MgO", "31,8809", "H2O+", "4,75"})
+                     Assert.Equal(2, Cell(f.dgvFormUnits, "OH"), 3)
+                     Assert.Equal(10, Cell(f.dgvFormUnits, "O"), 3)
+                 End Sub)
+    End Sub
+
 End Class
