@@ -143,7 +143,7 @@ Module modGrtCalc
             ionoh = ohc / anHO
             ionfcl = ionf * 0.5 + ioncl * 0.5
             oxsum = ionsi + iontio2 + ionzro2 + ionsno2 + ionyo15 + ionalo15 + ionscoo15 + ioncro15 +
-                ionvo15 + ionfeo15 + ionfeo + ionmno + ionmgo + ioncao + ionnao + ionf + ioncl + ionoh + ionfcl
+                ionvo15 + ionfeo15 + ionfeo + ionmno15 + ionmno + ionmgo + ioncao + ionnao + ionf + ioncl + ionoh + ionfcl
             ' Scales the anion sum to 12 oxygens; the same factor is applied to the cation moles
             ' below.
             koef = oxygen / oxsum
@@ -170,7 +170,7 @@ Module modGrtCalc
             oxnoh = ionoh * koef
             oxnfcl = oxnf * 0.5 + oxncl * 0.5
             sumoxn = oxnsi + oxnti + oxnzr + oxnsn + oxny + oxnal + oxnsc + oxncr + oxnv + oxnfe3 +
-                oxnfe2 + oxnmn2 + oxnmg + oxnca + oxnna + oxnf + oxncl + oxnoh + oxnfcl
+                oxnfe2 + oxnmn2 + oxnmn3 + oxnmg + oxnca + oxnna + oxnf + oxncl + oxnoh + oxnfcl
 
             'Cations recalculated on 12 oxygen
             cnsi = catmolsi * koef
@@ -192,7 +192,7 @@ Module modGrtCalc
             cnf = 0.25 * oxnf
             cncl = 0.25 * oxncl
             cnoh = catmoloh / 4 * koef
-            sumcn = cnsi + cnti + cnzr + cnsn + cny + cnal + cnsc + cncr + cnv + cnfe3 + cnfe2 + cnmn2 +
+            sumcn = cnsi + cnti + cnzr + cnsn + cny + cnal + cnsc + cncr + cnv + cnfe3 + cnfe2 + cnmn2 + cnmn3 +
                 cnmg + cnca + cnna + cnf + cncl + cnoh
 
             'Fe3+ and Mn3+ from charge balance
@@ -247,7 +247,8 @@ Module modGrtCalc
                     recmn3 = oxnmn3
                 End If
             End If
-            recmn2 = oxnmn2 - 2 / 3 * recmn3
+            ' Only estimated Mn3+ comes out of MnO; entered Mn2O3 is already apart from it.
+            recmn2 = oxnmn2 - 2 / 3 * (recmn3 - oxnmn3)
             recmg = oxnmg
             recca = oxnca
             recna = oxnna
@@ -401,7 +402,7 @@ Module modGrtCalc
                                 mgygr = 2 - (siygr + tiygr + zrygr + snygr + alygr + scygr + crygr + vygr + fe3ygr + mn3ygr)
                             End If
                         Else
-                            mgygr = 0
+                            mgygr = apfumg
                         End If
                     End If
                 Else

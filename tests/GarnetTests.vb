@@ -59,4 +59,30 @@ Public Class GarnetTests
                  End Sub)
     End Sub
 
+    <Fact>
+    Sub EnteredMn2O3CountsInBothSumsAndStaysOutOfMnO()
+        ' {Ca2,8Mn2+0,2}[Al1,4Fe3+0,1Mn3+0,5](Si3)O12 with Fe2O3 given.
+        WithForm(Sub(f)
+                     CalcGrt(f, {"SiO2", "38,3286", "Al2O3", "15,1766", "Fe2O3", "1,6978", "MnO", "3,0168", "Mn2O3", "8,3925", "CaO", "33,3877"})
+                     Assert.Equal(3, Cell(f.dgvPosZGrt, "Si"), 3)
+                     Assert.Equal(2.8, Cell(f.dgvPosXGrt, "Ca"), 3)
+                     Assert.Equal(0.2, Cell(f.dgvPosXGrt, "Mn2+"), 3)
+                     Assert.Equal(0.5, Cell(f.dgvPosYGrt, "Mn3+"), 3)
+                     ' No Fe2O3 and a little extra Si: with Mn2O3's oxygen counted the cations fall short, so nothing is estimated.
+                     CalcGrt(f, {"SiO2", "38,7228", "Al2O3", "16,3191", "Fe2O3", "0", "MnO", "3,0276", "Mn2O3", "8,4227", "CaO", "33,5077"})
+                     Assert.Equal(0.5 * 8 / 8.02, Cell(f.dgvPosYGrt, "Mn3+"), 2)
+                     Assert.Equal(0.2 * 8 / 8.02, Cell(f.dgvPosXGrt, "Mn2+"), 2)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Sub MgPairsTheSiInYWhenAllOfItFits()
+        ' {Ca3,05}[Al1,8Si0,1Mg0,05](Si3)O12: less Mg than Si in Y, and room for it.
+        WithForm(Sub(f)
+                     CalcGrt(f, {"SiO2", "41,2925", "Al2O3", "20,3435", "MgO", "0,4468", "CaO", "37,9172"})
+                     Assert.Equal(0.05, Cell(f.dgvPosYGrt, "Mg"), 3)
+                     Assert.Equal(0, Cell(f.dgvPosXGrt, "Mg"), 3)
+                 End Sub)
+    End Sub
+
 End Class
