@@ -48,16 +48,17 @@ Module modPxnCalc
         ' with all iron counted as Fe2+, since each conversion adds one charge. Example: a sum of
         ' 11.8 gives feipx = 0.2, and with Fe = 0.5, fepx = 0.3.
         If modCalcOption.feic = 0 Then
-            If (12 - 4 * (sipx + tipx) - 3 * alpx - 3 * crpx - 2 * (mnpx + mgpx + capx) - 2 * (fec * k) - napx - kpx) < 0 Then
+            If (12 - 4 * (sipx + tipx) - 3 * alpx - 3 * crpx - 3 * scpx - 2 * (mnpx + mgpx + capx + znpx + nipx) - 2 * (fec * k) - napx - kpx - lipx) < 0 Then
                 feipx = 0
                 fepx = fec * k
             Else
-                feipx = (12 - 4 * (sipx + tipx) - 3 * alpx - 3 * crpx - 2 * (mnpx + mgpx + capx) - 2 * (fec * k) - napx - kpx)
-                ' Ferrous iron is the remainder, floored at zero.
+                feipx = (12 - 4 * (sipx + tipx) - 3 * alpx - 3 * crpx - 3 * scpx - 2 * (mnpx + mgpx + capx + znpx + nipx) - 2 * (fec * k) - napx - kpx - lipx)
+                ' Ferrous iron is the remainder, floored at zero; Fe3+ is then all the iron there is.
                 If (fec * k - feipx) > 0 Then
                     fepx = fec * k - feipx
                 Else
                     fepx = 0
+                    feipx = fec * k
                 End If
             End If
         Else

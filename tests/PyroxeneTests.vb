@@ -68,4 +68,17 @@ Public Class PyroxeneTests
                  End Sub)
     End Sub
 
+    <Fact>
+    Sub NoFe3IsEstimatedBeyondTheIron()
+        WithForm(Sub(f)
+                     ' Spodumene LiAlSi2O6: Li's charge balances it.
+                     CalcPxn(f, {"SiO2", "64,5755", "Al2O3", "27,3957", "Li2O", "8,0288"})
+                     Assert.Equal(0, Cell(f.dgvM1posPxn, "Fe3+"), 3)
+                     Assert.Equal(1, Cell(f.dgvM1posPxn, "Al(VI)"), 3)
+                     ' Ca(Mg1,04)Si1,98O6 lacks charge but has no iron to give it.
+                     CalcPxn(f, {"SiO2", "54,8333", "Al2O3", "0", "Li2O", "0", "MgO", "19,3199", "CaO", "25,8468"})
+                     Assert.Equal(0, Cell(f.dgvTposPxn, "Fe3+") + Cell(f.dgvM1posPxn, "Fe3+"), 3)
+                 End Sub)
+    End Sub
+
 End Class
