@@ -1,5 +1,4 @@
 Partial Class Form1
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents tbcMinCalc As System.Windows.Forms.TabControl
     Friend WithEvents tbHbl As System.Windows.Forms.TabPage

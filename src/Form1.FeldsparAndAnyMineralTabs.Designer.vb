@@ -1,5 +1,4 @@
 Partial Class Form1
-    Inherits System.Windows.Forms.Form
 
     'Обязательная процедура для конструктора форм Windows Forms
     'Для ее изменения используйте конструктор форм Windows Form.  

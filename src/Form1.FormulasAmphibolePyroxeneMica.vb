@@ -1,5 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Builds the amphibole formula in five groups: {A}, [B], (C), (T), then O22 and (W). Each

@@ -1,5 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Writes garnet as {X}[Y](Z) followed by the anion site, closing each group with its total.

@@ -1,13 +1,6 @@
-Imports Microsoft.VisualBasic
-Imports System
-Imports System.Math
-
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     Private Sub itmCopyData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itmCopyData.Click
-
-        Dim dgvSelectionBounds As Rectangle
 
         ' GetClipboardContent covers only selected cells, so with no selection nothing is copied
         ' and the clipboard keeps its old content.
@@ -225,11 +218,9 @@ Partial Public Class Form1
         Dim vali2 As String
         Dim valy, valx As String
         Dim oxidearr(), aposarr(), bposarr(), cposarr(), tposarr(), wposarr(), modelarr(), totalarr() As String
-        Dim neoxstr, posaStr, posbStr, poscStr, tposStr, wposStr, modstr, minalstr As String
+        Dim neoxstr, posaStr, posbStr, poscStr, tposStr, wposStr, modstr As String
         Dim totalstr As String
-        Dim iRow, iA, iB, iC, iT, iW, iM, iMina As Integer
-        Dim AposCount, TposCount, modelcount, minalcount As Integer
-        Dim RowCount As Integer
+        Dim iRow, iA, iB, iC, iT, iW, iM As Integer
 
         SngAmf = 0   'Флаг для оценки загрузки предыдущего поля SngAmf - Индикатор предыдущей загрузки
 
@@ -325,12 +316,10 @@ Partial Public Class Form1
         Dim vali As String
         Dim vale As String
         Dim vali2 As String
-        Dim valy, valx, vall As String
+        Dim valy, vall As String
         Dim oxidearr(), aposarr(), bposarr(), cposarr(), modelarr(), minalarr(), indicarr() As String
         Dim neoxstr, posaStr, posbStr, poscStr, modstr, minalstr, indicstr As String
         Dim iRow, iA, iB, iC, iY, ii, ix As Integer
-        Dim AposCount As Integer
-        Dim RowCount As Integer
 
         oxidearr = Nothing
         aposarr = Nothing
@@ -414,7 +403,7 @@ Partial Public Class Form1
         Dim valy, valx, vall As String
         Dim oxidearr(), aposarr(), bposarr(), cposarr(), modelarr(), minalarr(), indicarr() As String
         Dim neoxstr, posaStr, posbStr, poscStr, modstr, minalstr, indicstr As String
-        Dim iRow, iA, iB, iC, iT, iM, ii, i3 As Integer
+        Dim iRow, iA, iB, iC, iT, iM, ii As Integer
 
         oxidearr = Nothing
         aposarr = Nothing
@@ -492,13 +481,12 @@ Partial Public Class Form1
     Private Sub InitTablGrt()
 
         Dim vali As String
-        Dim vale As String
         Dim vali2 As String
         Dim valy, valx, vall As String
         Dim oxidearr(), aposarr(), bposarr(), cposarr(), posfarr(), modelarr(), minalarr() As String
         Dim modeparr() As String
-        Dim neoxstr, posaStr, posbStr, poscStr, posfStr, modstr, minalstr, modpstr, vall2 As String
-        Dim iRow, iA, iB, iC, iT, iM, iY, ii, i3 As Integer
+        Dim neoxstr, posaStr, posbStr, poscStr, posfStr, modstr, minalstr, modpstr As String
+        Dim iRow, iA, iB, iC, iT, iM, iY, ii As Integer
 
         oxidearr = Nothing
         aposarr = Nothing
@@ -586,10 +574,10 @@ Partial Public Class Form1
         Dim vali As String
         Dim vale As String
         Dim vali2 As String
-        Dim valy, valx, vall As String
+        Dim valy As String
         Dim oxidearr(), aposarr(), bposarr(), modelarr(), minalarr() As String
         Dim neoxstr, posaStr, posbStr, modstr, minalstr As String
-        Dim iRow, iA, iB, iC, iY, ii, i3 As Integer
+        Dim iRow, iA, iB, iC, iY As Integer
 
         oxidearr = Nothing
         aposarr = Nothing

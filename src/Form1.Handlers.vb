@@ -1,5 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Copy both spinner values at startup so frmEl and frmSum match the spinners before any

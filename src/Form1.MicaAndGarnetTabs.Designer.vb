@@ -1,5 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponentPart4()

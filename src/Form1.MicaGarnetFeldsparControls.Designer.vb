@@ -1,5 +1,4 @@
 Partial Class Form1
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents txtSortMic As System.Windows.Forms.TextBox

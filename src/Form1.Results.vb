@@ -1,6 +1,4 @@
-Imports System.Drawing.Printing
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     Private Sub ShowResultsAmf()
         'Отображение результатов расчета по амфиболам
