@@ -20,10 +20,6 @@ Partial Public Class Form1
 
     Private Sub itmCopyToBuff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itmCopyToBuff.Click
 
-
-        Dim tmprtf As String
-
-        tmprtf = CurRtb.Rtf
         ' An empty box copies nothing, leaving the previous clipboard content in place.
         If CurRtb.Text = "" Then
             Exit Sub
@@ -32,7 +28,7 @@ Partial Public Class Form1
             ' editors, and as plain text for those that take no RTF. Without conversion, so that no
             ' System.String format trips Mono as above.
             Dim data As New DataObject()
-            data.SetData(DataFormats.Rtf, False, tmprtf)
+            data.SetData(DataFormats.Rtf, False, CurRtb.Rtf)
             data.SetData(DataFormats.Text, False, CurRtb.Text)
             Clipboard.SetDataObject(data, True)
         End If
@@ -50,7 +46,6 @@ Partial Public Class Form1
         Dim iUbound, iRow, iCol As Integer
         Dim strarr() As String
         Dim k As Integer
-        Dim tmpval As String
         Dim parstr As String
         Dim arstr As Array
         Dim k2 As Integer
@@ -84,9 +79,7 @@ Partial Public Class Form1
         For k = 0 To iUbound
             ' Entries already contain no CR or LF, so this only skips empty lines.
             If strarr(k).TrimEnd(vbLf) <> "" Then
-                tmpval = strarr(k).ToString
-
-                arstr = Split(tmpval, vbTab)
+                arstr = Split(strarr(k), vbTab)
                 k2 = arstr.GetUpperBound(0)
                 ' A tab means the copied range spans more than one column. The whole paste stops
                 ' at the first such line.
@@ -99,7 +92,7 @@ Partial Public Class Form1
                 ' Points become commas before the numeric test, and the cell always receives the
                 ' comma form, so "12.5" is stored as "12,5". IsNumeric judges the text by the
                 ' current culture.
-                parstr = Replace(strarr(k).ToString, ".", ",")
+                parstr = Replace(strarr(k), ".", ",")
                 If Not IsNumeric(parstr) Then
                     strMsg = "Попытка вставить нецифровые данные!"
                     MsgBox(strMsg, MsgBoxStyle.Critical) ' Отображаем первое Msgbox
@@ -213,10 +206,6 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTablAmf()
 
-        Dim vali As String
-        Dim vale As String
-        Dim vali2 As String
-        Dim valy, valx As String
         Dim oxidearr(), aposarr(), bposarr(), cposarr(), tposarr(), wposarr(), modelarr(), totalarr() As String
         Dim neoxstr, posaStr, posbStr, poscStr, tposStr, wposStr, modstr As String
         Dim totalstr As String
@@ -224,84 +213,65 @@ Partial Public Class Form1
 
         SngAmf = 0   'Флаг для оценки загрузки предыдущего поля SngAmf - Индикатор предыдущей загрузки
 
-        oxidearr = Nothing
-        aposarr = Nothing
-        bposarr = Nothing
-        cposarr = Nothing
-        tposarr = Nothing
-        wposarr = Nothing
-        modelarr = Nothing
-        totalarr = Nothing
-
         neoxstr = "SiO2@TiO2@Al2O3@Cr2O3@Fe2O3@FeO@MnO@MgO@CaO@Na2O@K2O@F@Cl@H2O+@P2O5@ZrO2@Sc2O3@V2O3@Mn2O3@CoO@NiO@ZnO@BeO@SrO@PbO@Li2O"
-        posaStr = "Si@P@Be@Al(IV)@Ti@Fe3+"
+        tposStr = "Si@P@Be@Al(IV)@Ti@Fe3+"
         poscStr = "Ti@Zr@Al(VI)@Sc@V@Cr@Mn3+@Fe3+@Co@Ni@Zn@Mn2+@Fe2+@Mg@Li"
         posbStr = "Mn2+@Fe2+@Mg@Li@Ca@Sr@Na"
-        tposStr = "Ca@Li@Na@Pb@K"
+        posaStr = "Ca@Li@Na@Pb@K"
         wposStr = "OH@F@Cl@O"
         totalstr = "Ti(tot)@Al(tot)@Fe3+(tot)@Fe2+(tot)@Mn(tot)@Mg(tot)@Ca(tot)@Li(tot)@Na(tot)@SumZ"
         modstr = "f@XFe@XMg"
 
-        ' The A-site grid is filled from tposStr and the T-site grid from posaStr, so each of
-        ' these two lists appears under the grid whose name does not match the string's.
-        oxidearr = neoxstr.Split(CStr("@"))
-        aposarr = tposStr.Split(CStr("@"))
-        bposarr = posbStr.Split(CStr("@"))
-        cposarr = poscStr.Split(CStr("@"))
-        tposarr = posaStr.Split(CStr("@"))
-        wposarr = wposStr.Split(CStr("@"))
-        totalarr = totalstr.Split(CStr("@"))
-        modelarr = modstr.Split(CStr("@"))
+        oxidearr = neoxstr.Split("@"c)
+        aposarr = posaStr.Split("@"c)
+        bposarr = posbStr.Split("@"c)
+        cposarr = poscStr.Split("@"c)
+        tposarr = tposStr.Split("@"c)
+        wposarr = wposStr.Split("@"c)
+        totalarr = totalstr.Split("@"c)
+        modelarr = modstr.Split("@"c)
 
         ' Rows(iRow) matches the label's position only while the grid starts with no rows. A
         ' second call would write the labels into the existing rows and leave the newly added ones
         ' blank.
         For iRow = 0 To oxidearr.Count - 1
             dgvOxidesAmf.Rows.Add()
-            vali = oxidearr(iRow)
-            dgvOxidesAmf.Rows(iRow).Cells(0).Value = vali
+            dgvOxidesAmf.Rows(iRow).Cells(0).Value = oxidearr(iRow)
         Next
 
         For iA = 0 To aposarr.Count - 1
             dgvAposAmf.Rows.Add()
-            vale = aposarr(iA)
-            dgvAposAmf.Rows(iA).Cells(0).Value = vale
+            dgvAposAmf.Rows(iA).Cells(0).Value = aposarr(iA)
         Next
 
         For iB = 0 To bposarr.Count - 1
             dgvBposAmf.Rows.Add()
-            vali2 = bposarr(iB)
-            dgvBposAmf.Rows(iB).Cells(0).Value = vali2
+            dgvBposAmf.Rows(iB).Cells(0).Value = bposarr(iB)
         Next
 
         For iC = 0 To cposarr.Count - 1
             dgvCposAmf.Rows.Add()
-            valy = cposarr(iC)
-            dgvCposAmf.Rows(iC).Cells(0).Value = valy
+            dgvCposAmf.Rows(iC).Cells(0).Value = cposarr(iC)
         Next
 
         For iT = 0 To tposarr.Count - 1
             dgvTposAmf.Rows.Add()
-            valx = tposarr(iT)
-            dgvTposAmf.Rows(iT).Cells(0).Value = valx
+            dgvTposAmf.Rows(iT).Cells(0).Value = tposarr(iT)
         Next
 
         For iW = 0 To wposarr.Count - 1
             dgvWposAmf.Rows.Add()
-            valx = wposarr(iW)
-            dgvWposAmf.Rows(iW).Cells(0).Value = valx
+            dgvWposAmf.Rows(iW).Cells(0).Value = wposarr(iW)
         Next
 
         For iT = 0 To totalarr.Count - 1
             dgvTotalAmf.Rows.Add()
-            valx = totalarr(iT)
-            dgvTotalAmf.Rows(iT).Cells(0).Value = valx
+            dgvTotalAmf.Rows(iT).Cells(0).Value = totalarr(iT)
         Next
 
         For iM = 0 To modelarr.Count - 1
             dgvModAmf.Rows.Add()
-            valx = modelarr(iM)
-            dgvModAmf.Rows(iM).Cells(0).Value = valx
+            dgvModAmf.Rows(iM).Cells(0).Value = modelarr(iM)
         Next
 
     End Sub
@@ -313,21 +283,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTablPxn()
 
-        Dim vali As String
-        Dim vale As String
-        Dim vali2 As String
-        Dim valy, vall As String
         Dim oxidearr(), aposarr(), bposarr(), cposarr(), modelarr(), minalarr(), indicarr() As String
         Dim neoxstr, posaStr, posbStr, poscStr, modstr, minalstr, indicstr As String
         Dim iRow, iA, iB, iC, iY, ii, ix As Integer
-
-        oxidearr = Nothing
-        aposarr = Nothing
-        bposarr = Nothing
-        cposarr = Nothing
-        modelarr = Nothing
-        minalarr = Nothing
-        indicarr = Nothing
 
         neoxstr = "SiO2@TiO2@Al2O3@Cr2O3@Fe2O3@FeO@MnO@MgO@CaO@Na2O@K2O@Sc2O3@ZnO@NiO@Li2O"
         posaStr = "Si@Al(IV)@Fe3+"
@@ -337,139 +295,110 @@ Partial Public Class Form1
         modstr = "X(Fe)@X(Mn)@X(Mg)@X(Ca)"
         indicstr = "J@Q@Al(tot)"
 
-        oxidearr = neoxstr.Split(CStr("@"))
-        aposarr = posaStr.Split(CStr("@"))
-        bposarr = posbStr.Split(CStr("@"))
-        cposarr = poscStr.Split(CStr("@"))
-        modelarr = modstr.Split(CStr("@"))
-        minalarr = minalstr.Split(CStr("@"))
-        ' Passing a one-character string gives the same split as the CStr form used elsewhere.
-        indicarr = indicstr.Split("@")
+        oxidearr = neoxstr.Split("@"c)
+        aposarr = posaStr.Split("@"c)
+        bposarr = posbStr.Split("@"c)
+        cposarr = poscStr.Split("@"c)
+        modelarr = modstr.Split("@"c)
+        minalarr = minalstr.Split("@"c)
+        indicarr = indicstr.Split("@"c)
 
         For iRow = 0 To oxidearr.Count - 1
             dgvOxidesPxn.Rows.Add()
-            vali = oxidearr(iRow)
-            dgvOxidesPxn.Rows(iRow).Cells(0).Value = vali
+            dgvOxidesPxn.Rows(iRow).Cells(0).Value = oxidearr(iRow)
         Next
 
         For iA = 0 To aposarr.Count - 1
             dgvTposPxn.Rows.Add()
-            valy = aposarr(iA)
-            dgvTposPxn.Rows(iA).Cells(0).Value = valy
+            dgvTposPxn.Rows(iA).Cells(0).Value = aposarr(iA)
         Next
 
         For iB = 0 To bposarr.Count - 1
             dgvM1posPxn.Rows.Add()
-            vali = bposarr(iB)
-            dgvM1posPxn.Rows(iB).Cells(0).Value = vali
+            dgvM1posPxn.Rows(iB).Cells(0).Value = bposarr(iB)
         Next
 
         For iC = 0 To cposarr.Count - 1
             dgvM2posPxn.Rows.Add()
-            vali2 = cposarr(iC)
-            dgvM2posPxn.Rows(iC).Cells(0).Value = vali2
+            dgvM2posPxn.Rows(iC).Cells(0).Value = cposarr(iC)
         Next
 
         For iY = 0 To minalarr.Count - 1
             dgvMinalPxn.Rows.Add()
-            vale = minalarr(iY)
-            dgvMinalPxn.Rows(iY).Cells(0).Value = vale
+            dgvMinalPxn.Rows(iY).Cells(0).Value = minalarr(iY)
         Next
 
         For ii = 0 To modelarr.Count - 1
             dgvModPxn.Rows.Add()
-            valy = modelarr(ii)
-            dgvModPxn.Rows(ii).Cells(0).Value = valy
+            dgvModPxn.Rows(ii).Cells(0).Value = modelarr(ii)
         Next
 
         For ix = 0 To indicarr.Count - 1
             dgvIndPxn.Rows.Add()
-            vall = indicarr(ix)
-            dgvIndPxn.Rows(ix).Cells(0).Value = vall
+            dgvIndPxn.Rows(ix).Cells(0).Value = indicarr(ix)
         Next
 
     End Sub
 
     ''' <summary>
-    ''' Fills the mica tables. Apart from the oxide grid, the lists do not go to the grids their
-    ''' names suggest: dgvIposMic gets posaStr, dgvMposMic posbStr, dgvTposMic poscStr, dgvAposMic
-    ''' the OH/F/Cl list from minalstr, dgvMinalMic the modstr list and dgvModMic the indicstr list.
+    ''' Fills the mica tables: the I grid from posaStr, M from posbStr, T from poscStr, then the
+    ''' OH/F/Cl grid, end members and moduli.
     ''' </summary>
     Private Sub InitTablMic()
 
-        Dim vali As String
-        Dim vale As String
-        Dim vali2 As String
-        Dim valy, valx, vall As String
-        Dim oxidearr(), aposarr(), bposarr(), cposarr(), modelarr(), minalarr(), indicarr() As String
-        Dim neoxstr, posaStr, posbStr, poscStr, modstr, minalstr, indicstr As String
+        Dim oxidearr(), aposarr(), bposarr(), cposarr(), minalarr(), anionarr(), modelarr() As String
+        Dim neoxstr, posaStr, posbStr, poscStr, minalstr, anionStr, modstr As String
         Dim iRow, iA, iB, iC, iT, iM, ii As Integer
-
-        oxidearr = Nothing
-        aposarr = Nothing
-        bposarr = Nothing
-        cposarr = Nothing
-        modelarr = Nothing
-        minalarr = Nothing
-        indicarr = Nothing
 
         neoxstr = "SiO2@TiO2@Al2O3@Cr2O3@Fe2O3@FeO@MnO@MgO@CaO@Na2O@K2O@F@Cl@H2O+@V2O3@B2O3@BaO@SrO@ZnO@NiO@Li2O@Rb2O@Cs2O"
         posaStr = "Na@K@Rb@Cs@Ca@Ba@Sr"
         posbStr = "Li@Fe2+@Mn@Mg@Zn@Ni@Al(VI)@Ti@Cr@V@Fe3+"
         poscStr = "Si@Al(IV)@B@Fe3+"
-        minalstr = "OH@F@Cl"
-        modstr = "Phl@Ann@Sid@Eas"
-        indicstr = "Al(tot)@I.E.@Mg x Li@X(Mg)@X(Fe)@X(Al)@mgli@feal"
+        anionStr = "OH@F@Cl"
+        minalstr = "Phl@Ann@Sid@Eas"
+        modstr = "Al(tot)@I.E.@Mg x Li@X(Mg)@X(Fe)@X(Al)@mgli@feal"
 
-
-        oxidearr = neoxstr.Split(CStr("@"))
-        aposarr = posaStr.Split(CStr("@"))
-        bposarr = posbStr.Split(CStr("@"))
-        cposarr = poscStr.Split(CStr("@"))
-        modelarr = modstr.Split(CStr("@"))
-        minalarr = minalstr.Split(CStr("@"))
-        indicarr = indicstr.Split(CStr("@"))
+        oxidearr = neoxstr.Split("@"c)
+        aposarr = posaStr.Split("@"c)
+        bposarr = posbStr.Split("@"c)
+        cposarr = poscStr.Split("@"c)
+        minalarr = minalstr.Split("@"c)
+        anionarr = anionStr.Split("@"c)
+        modelarr = modstr.Split("@"c)
 
         For iRow = 0 To oxidearr.Count - 1
             dgvOxidesMic.Rows.Add()
-            vali = oxidearr(iRow)
-            dgvOxidesMic.Rows(iRow).Cells(0).Value = vali
+            dgvOxidesMic.Rows(iRow).Cells(0).Value = oxidearr(iRow)
         Next
 
         For iA = 0 To aposarr.Count - 1
             dgvIposMic.Rows.Add()
-            valy = aposarr(iA)
-            dgvIposMic.Rows(iA).Cells(0).Value = valy
+            dgvIposMic.Rows(iA).Cells(0).Value = aposarr(iA)
         Next
 
         For iB = 0 To bposarr.Count - 1
             dgvMposMic.Rows.Add()
-            vali = bposarr(iB)
-            dgvMposMic.Rows(iB).Cells(0).Value = vali
+            dgvMposMic.Rows(iB).Cells(0).Value = bposarr(iB)
         Next
 
         For iC = 0 To cposarr.Count - 1
             dgvTposMic.Rows.Add()
-            vali2 = cposarr(iC)
-            dgvTposMic.Rows(iC).Cells(0).Value = vali2
+            dgvTposMic.Rows(iC).Cells(0).Value = cposarr(iC)
         Next
 
-        For iT = 0 To minalarr.Count - 1
+        For iT = 0 To anionarr.Count - 1
             dgvAposMic.Rows.Add()
-            valx = minalarr(iT)
-            dgvAposMic.Rows(iT).Cells(0).Value = valx
+            dgvAposMic.Rows(iT).Cells(0).Value = anionarr(iT)
         Next
 
-        For iM = 0 To modelarr.Count - 1
+        For iM = 0 To minalarr.Count - 1
             dgvMinalMic.Rows.Add()
-            vall = modelarr(iM)
-            dgvMinalMic.Rows(iM).Cells(0).Value = vall
+            dgvMinalMic.Rows(iM).Cells(0).Value = minalarr(iM)
         Next
 
-        For ii = 0 To indicarr.Count - 1
+        For ii = 0 To modelarr.Count - 1
             dgvModMic.Rows.Add()
-            vale = indicarr(ii)
-            dgvModMic.Rows(ii).Cells(0).Value = vale
+            dgvModMic.Rows(ii).Cells(0).Value = modelarr(ii)
         Next
 
     End Sub
@@ -480,22 +409,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTablGrt()
 
-        Dim vali As String
-        Dim vali2 As String
-        Dim valy, valx, vall As String
         Dim oxidearr(), aposarr(), bposarr(), cposarr(), posfarr(), modelarr(), minalarr() As String
         Dim modeparr() As String
         Dim neoxstr, posaStr, posbStr, poscStr, posfStr, modstr, minalstr, modpstr As String
         Dim iRow, iA, iB, iC, iT, iM, iY, ii As Integer
-
-        oxidearr = Nothing
-        aposarr = Nothing
-        bposarr = Nothing
-        cposarr = Nothing
-        posfarr = Nothing
-        modelarr = Nothing
-        minalarr = Nothing
-        modeparr = Nothing
 
         neoxstr = "SiO2@TiO2@Al2O3@Cr2O3@Fe2O3@FeO@MnO@MgO@CaO@Na2O@K2O@F@Cl@H2O+@ZrO2@SnO2@Y2O3@Sc2O3@V2O3@Mn2O3"
         posaStr = "Na@Mg@Ca@Mn2+@Fe2+@Y"
@@ -505,61 +422,53 @@ Partial Public Class Form1
         minalstr = "Pyr.@Alm.@Spess.@Andr.@Gross.@Uvar."
         modstr = "f@XFe@XMn@XMg@XCa@ModMg"
         modpstr = "RI@a0"
-        oxidearr = neoxstr.Split(CStr("@"))
-        aposarr = posaStr.Split(CStr("@"))
-        bposarr = posbStr.Split(CStr("@"))
-        cposarr = poscStr.Split(CStr("@"))
-        posfarr = posfStr.Split(CStr("@"))
-        modelarr = modstr.Split(CStr("@"))
-        minalarr = minalstr.Split(CStr("@"))
-        modeparr = modpstr.Split(CStr("@"))
+        oxidearr = neoxstr.Split("@"c)
+        aposarr = posaStr.Split("@"c)
+        bposarr = posbStr.Split("@"c)
+        cposarr = poscStr.Split("@"c)
+        posfarr = posfStr.Split("@"c)
+        modelarr = modstr.Split("@"c)
+        minalarr = minalstr.Split("@"c)
+        modeparr = modpstr.Split("@"c)
 
         For iRow = 0 To oxidearr.Count - 1
             dgvOxidesGrt.Rows.Add()
-            vali = oxidearr(iRow)
-            dgvOxidesGrt.Rows(iRow).Cells(0).Value = vali
+            dgvOxidesGrt.Rows(iRow).Cells(0).Value = oxidearr(iRow)
         Next
 
         For iA = 0 To aposarr.Count - 1
             dgvPosXGrt.Rows.Add()
-            valy = aposarr(iA)
-            dgvPosXGrt.Rows(iA).Cells(0).Value = valy
+            dgvPosXGrt.Rows(iA).Cells(0).Value = aposarr(iA)
         Next
 
         For iB = 0 To bposarr.Count - 1
             dgvPosYGrt.Rows.Add()
-            vall = bposarr(iB)
-            dgvPosYGrt.Rows(iB).Cells(0).Value = vall
+            dgvPosYGrt.Rows(iB).Cells(0).Value = bposarr(iB)
         Next
 
         For iC = 0 To cposarr.Count - 1
             dgvPosZGrt.Rows.Add()
-            valx = cposarr(iC)
-            dgvPosZGrt.Rows(iC).Cells(0).Value = valx
+            dgvPosZGrt.Rows(iC).Cells(0).Value = cposarr(iC)
         Next
 
         For iT = 0 To posfarr.Count - 1
             dgvPosFGrt.Rows.Add()
-            vali2 = posfarr(iT)
-            dgvPosFGrt.Rows(iT).Cells(0).Value = vali2
+            dgvPosFGrt.Rows(iT).Cells(0).Value = posfarr(iT)
         Next
 
         For ii = 0 To minalarr.Count - 1
             dgvMinalGrt.Rows.Add()
-            vali = minalarr(ii)
-            dgvMinalGrt.Rows(ii).Cells(0).Value = vali
+            dgvMinalGrt.Rows(ii).Cells(0).Value = minalarr(ii)
         Next
 
         For iM = 0 To modelarr.Count - 1
             dgvModGrt.Rows.Add()
-            valy = modelarr(iM)
-            dgvModGrt.Rows(iM).Cells(0).Value = valy
+            dgvModGrt.Rows(iM).Cells(0).Value = modelarr(iM)
         Next
 
         For iY = 0 To modeparr.Count - 1
             dgvParamGrt.Rows.Add()
-            vall = modeparr(iY)
-            dgvParamGrt.Rows(iY).Cells(0).Value = vall
+            dgvParamGrt.Rows(iY).Cells(0).Value = modeparr(iY)
         Next
 
     End Sub
@@ -571,19 +480,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTablFs()
 
-        Dim vali As String
-        Dim vale As String
-        Dim vali2 As String
-        Dim valy As String
         Dim oxidearr(), aposarr(), bposarr(), modelarr(), minalarr() As String
         Dim neoxstr, posaStr, posbStr, modstr, minalstr As String
         Dim iRow, iA, iB, iC, iY As Integer
-
-        oxidearr = Nothing
-        aposarr = Nothing
-        bposarr = Nothing
-        modelarr = Nothing
-        minalarr = Nothing
 
         neoxstr = "SiO2@TiO2@Al2O3@Fe2O3@FeO@MnO@MgO@CaO@BaO@SrO@Na2O@K2O"
         posaStr = "Na@K@Ca@Ba@Sr@Fe2+@Mn@Mg"
@@ -591,40 +490,35 @@ Partial Public Class Form1
         minalstr = "Alb.@Anort.@Orth."
         modstr = "XNa@XK@XCa"
 
-        oxidearr = neoxstr.Split(CStr("@"))
-        aposarr = posaStr.Split(CStr("@"))
-        bposarr = posbStr.Split(CStr("@"))
-        minalarr = minalstr.Split(CStr("@"))
-        modelarr = modstr.Split(CStr("@"))
+        oxidearr = neoxstr.Split("@"c)
+        aposarr = posaStr.Split("@"c)
+        bposarr = posbStr.Split("@"c)
+        minalarr = minalstr.Split("@"c)
+        modelarr = modstr.Split("@"c)
 
         For iRow = 0 To oxidearr.Count - 1
             dgvOxidesFs.Rows.Add()
-            vali = oxidearr(iRow)
-            dgvOxidesFs.Rows(iRow).Cells(0).Value = vali
+            dgvOxidesFs.Rows(iRow).Cells(0).Value = oxidearr(iRow)
         Next
 
         For iA = 0 To aposarr.Count - 1
             dgvP1posFs.Rows.Add()
-            valy = aposarr(iA)
-            dgvP1posFs.Rows(iA).Cells(0).Value = valy
+            dgvP1posFs.Rows(iA).Cells(0).Value = aposarr(iA)
         Next
 
         For iB = 0 To bposarr.Count - 1
             dgvP2posFs.Rows.Add()
-            vali = bposarr(iB)
-            dgvP2posFs.Rows(iB).Cells(0).Value = vali
+            dgvP2posFs.Rows(iB).Cells(0).Value = bposarr(iB)
         Next
 
         For iC = 0 To minalarr.Count - 1
             dgvMinalFs.Rows.Add()
-            vali2 = minalarr(iC)
-            dgvMinalFs.Rows(iC).Cells(0).Value = vali2
+            dgvMinalFs.Rows(iC).Cells(0).Value = minalarr(iC)
         Next
 
         For iY = 0 To modelarr.Count - 1
             dgvModFs.Rows.Add()
-            vale = modelarr(iY)
-            dgvModFs.Rows(iY).Cells(0).Value = vale
+            dgvModFs.Rows(iY).Cells(0).Value = modelarr(iY)
         Next
 
     End Sub
