@@ -145,8 +145,7 @@ Partial Public Class Form1
         ShowElement(rtbFormulaFs, ")", P2Sum, frmSum, "-")
         ' The oxygen count is fixed at 8, not read from a grid, and is passed with 0 in place of
         ' frmEl.
-        Dim OScore As Single = 8
-        ShowElement(rtbFormulaFs, "O", OScore, 0, "-")
+        ShowElement(rtbFormulaFs, "O", 8, 0, "-")
 
     End Sub
 
@@ -156,8 +155,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ShowFormulaAny()
 
-        ' Nothing assigned to a Single gives 0.
-        Dim AnyEl As Single = Nothing
+        Dim AnyEl As Single
         AnyEl = CType(dgvFormUnits.Rows(13).Cells(1).Value, Single)
         If AnyEl > 0 Then ShowElement(rtbFormulaAny, "Na", AnyEl, frmEl, "-")
         AnyEl = CType(dgvFormUnits.Rows(14).Cells(1).Value, Single)

@@ -213,7 +213,7 @@ Partial Public Class Form1
 
         SngAmf = 0   'Флаг для оценки загрузки предыдущего поля SngAmf - Индикатор предыдущей загрузки
 
-        neoxstr = "SiO2@TiO2@Al2O3@Cr2O3@Fe2O3@FeO@MnO@MgO@CaO@Na2O@K2O@F@Cl@H2O+@P2O5@ZrO2@Sc2O3@V2O3@Mn2O3@CoO@NiO@ZnO@BeO@SrO@PbO@Li2O"
+        neoxstr = nmOxAmf
         tposStr = "Si@P@Be@Al(IV)@Ti@Fe3+"
         poscStr = "Ti@Zr@Al(VI)@Sc@V@Cr@Mn3+@Fe3+@Co@Ni@Zn@Mn2+@Fe2+@Mg@Li"
         posbStr = "Mn2+@Fe2+@Mg@Li@Ca@Sr@Na"
@@ -287,7 +287,7 @@ Partial Public Class Form1
         Dim neoxstr, posaStr, posbStr, poscStr, modstr, minalstr, indicstr As String
         Dim iRow, iA, iB, iC, iY, ii, ix As Integer
 
-        neoxstr = "SiO2@TiO2@Al2O3@Cr2O3@Fe2O3@FeO@MnO@MgO@CaO@Na2O@K2O@Sc2O3@ZnO@NiO@Li2O"
+        neoxstr = nmOxPxnStandart
         posaStr = "Si@Al(IV)@Fe3+"
         posbStr = "Al(VI)@Fe3+@Ti@Cr@Sc@Zn@Ni@Mg@Fe2+@Mn"
         poscStr = "Mg@Fe2+@Mn@Li@Ca@Na"
@@ -350,7 +350,7 @@ Partial Public Class Form1
         Dim neoxstr, posaStr, posbStr, poscStr, minalstr, anionStr, modstr As String
         Dim iRow, iA, iB, iC, iT, iM, ii As Integer
 
-        neoxstr = "SiO2@TiO2@Al2O3@Cr2O3@Fe2O3@FeO@MnO@MgO@CaO@Na2O@K2O@F@Cl@H2O+@V2O3@B2O3@BaO@SrO@ZnO@NiO@Li2O@Rb2O@Cs2O"
+        neoxstr = nmOxMicaStandart
         posaStr = "Na@K@Rb@Cs@Ca@Ba@Sr"
         posbStr = "Li@Fe2+@Mn@Mg@Zn@Ni@Al(VI)@Ti@Cr@V@Fe3+"
         poscStr = "Si@Al(IV)@B@Fe3+"
@@ -414,7 +414,7 @@ Partial Public Class Form1
         Dim neoxstr, posaStr, posbStr, poscStr, posfStr, modstr, minalstr, modpstr As String
         Dim iRow, iA, iB, iC, iT, iM, iY, ii As Integer
 
-        neoxstr = "SiO2@TiO2@Al2O3@Cr2O3@Fe2O3@FeO@MnO@MgO@CaO@Na2O@K2O@F@Cl@H2O+@ZrO2@SnO2@Y2O3@Sc2O3@V2O3@Mn2O3"
+        neoxstr = nmOxGrtStandart
         posaStr = "Na@Mg@Ca@Mn2+@Fe2+@Y"
         posbStr = "Mg@Al@Si@Sc@Ti@V@Cr@Fe2+@Fe3+@Mn3+@Zr@Sn"
         poscStr = "Si@Al@Fe3+"
@@ -484,7 +484,7 @@ Partial Public Class Form1
         Dim neoxstr, posaStr, posbStr, modstr, minalstr As String
         Dim iRow, iA, iB, iC, iY As Integer
 
-        neoxstr = "SiO2@TiO2@Al2O3@Fe2O3@FeO@MnO@MgO@CaO@BaO@SrO@Na2O@K2O"
+        neoxstr = nmOxFsStandart
         posaStr = "Na@K@Ca@Ba@Sr@Fe2+@Mn@Mg"
         posbStr = "Al@Ti@Fe3+@Si"
         minalstr = "Alb.@Anort.@Orth."

@@ -6,16 +6,13 @@ Partial Public Class Form1
     'общая
     Private Sub InitTablAny()
         Dim OxideNom() As String
-        Dim MinalNom() As String
+        Dim ElementNom() As String
         Dim ModNom() As String
-        Dim OxideO As String
-        Dim MinalO As String
-        Dim ModO As String
 
         ' Each list is split on "@", and its order becomes the grid's row order. No name may
         ' contain "@".
-        Dim OxideName As String = "SiO2@TiO2@Al2O3@Cr2O3@Fe2O3@FeO@MnO@MgO@CaO@Na2O@K2O@F@Cl@H2O+@CO2@SO3@P2O5@ZnO@NiO@BaO@SrO"
-        Dim MineralName As String = "Si@Ti@Al@Cr@Fe3+@Fe2+@Zn@Ni@Mn@Mg@Ca@Ba@Sr@Na@K@P@C@S@F@Cl@OH@O"
+        Dim OxideName As String = nmOxMinDef
+        Dim ElementName As String = "Si@Ti@Al@Cr@Fe3+@Fe2+@Zn@Ni@Mn@Mg@Ca@Ba@Sr@Na@K@P@C@S@F@Cl@OH@O"
         Dim ModName As String = "XFe@XMn@XMg@XCa"
 
 
@@ -23,12 +20,8 @@ Partial Public Class Form1
         Dim k As Integer
         Dim m As Integer
 
-        OxideNom = Nothing
-        MinalNom = Nothing
-        ModNom = Nothing
-
         OxideNom = OxideName.Split("@")
-        MinalNom = MineralName.Split("@")
+        ElementNom = ElementName.Split("@")
         ModNom = ModName.Split("@")
 
         ' Row i is labelled right after Rows.Add, which assumes the grid starts with no rows. If
@@ -37,22 +30,19 @@ Partial Public Class Form1
         For i = 0 To OxideNom.Count - 1
 
             dgvOxidesAny.Rows.Add()
-            OxideO = OxideNom(i)
-            dgvOxidesAny.Rows(i).Cells(0).Value = OxideO
+            dgvOxidesAny.Rows(i).Cells(0).Value = OxideNom(i)
         Next
 
-        For k = 0 To MinalNom.Count - 1
+        For k = 0 To ElementNom.Count - 1
             dgvFormUnits.Rows.Add()
 
-            MinalO = MinalNom(k)
-            dgvFormUnits.Rows(k).Cells(0).Value = MinalO
+            dgvFormUnits.Rows(k).Cells(0).Value = ElementNom(k)
         Next
 
         For m = 0 To ModNom.Count - 1
             dgvModAny.Rows.Add()
 
-            ModO = ModNom(m)
-            dgvModAny.Rows(m).Cells(0).Value = ModO
+            dgvModAny.Rows(m).Cells(0).Value = ModNom(m)
         Next
     End Sub
 

@@ -75,7 +75,6 @@ Partial Public Class Form1
             .lblTypAmf.Text = AmfType
             .txtGroupAmf.Text = AmfGroupName
             .txtSortAmf.Text = AmfSortName
-            Return
         End With
     End Sub
 
@@ -126,7 +125,6 @@ Partial Public Class Form1
             .dgvIndPxn.Rows(2).Cells(1).Value = Altotpx
             .txtGroupPxn.Text = pxgroup
             .txtSortPxn.Text = pxname
-            Return
         End With
     End Sub
 
@@ -185,7 +183,6 @@ Partial Public Class Form1
             .lblTypeMic.Text = TypeNameMic
             .txtGroupMic.Text = grNameMic
             .txtSortMic.Text = nameMic
-            Return
         End With
     End Sub
 
@@ -244,7 +241,6 @@ Partial Public Class Form1
             .dgvParamGrt.Rows(1).Cells(1).Value = a0gr
             .txtGroupGrt.Text = grtgroup
             .txtSortGrt.Text = grtname
-            Return
         End With
     End Sub
 
@@ -277,7 +273,6 @@ Partial Public Class Form1
             .dgvModFs.Rows(2).Cells(1).Value = xcafs
             .txtGroupFs.Text = FsGroup
             .txtSortFs.Text = FsName
-            Return
         End With
     End Sub
 
@@ -317,17 +312,13 @@ Partial Public Class Form1
             '
             .txtDeltaOAny.Text = Format(deltaO, "0.00")
             .txtSumOxCorrAny.Text = Format(SumOxCorr, "0.00")
-            Return
         End With
     End Sub
 
     ''' <summary>
-    ''' Formula is late-bound, so it must expose RichTextBox-style members (SelectionFont,
-    ''' SelectedText, SelectionCharOffset, AppendText). Any other object fails only at run time with
-    ''' a missing-member error. Call once per element to build a formula such as Mg with a lower
-    ''' index.
+    ''' Call once per element to build a formula such as Mg with a lower index.
     ''' </summary>
-    Private Sub ShowElement(ByVal Formula As Object, ByVal Elm As String, ByVal loInd As Single, ByVal Frmt As Integer, ByVal UpInd As String)
+    Private Sub ShowElement(ByVal Formula As RichTextBox, ByVal Elm As String, ByVal loInd As Single, ByVal Frmt As Integer, ByVal UpInd As String)
         'Отображение в виде формулы
         Dim fOutC As String
         Dim fOutN As String
