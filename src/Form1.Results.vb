@@ -170,7 +170,7 @@ Partial Public Class Form1
             .dgvMinalMic.Rows(3).Cells(1).Value = est
             .txtSumMinalMic.Text = Format(summinmc, "0.000")
             '
-            .dgvModMic.Rows(0).Cells(1).Value = Altot
+            .dgvModMic.Rows(0).Cells(1).Value = altotmc
             .dgvModMic.Rows(1).Cells(1).Value = iemc
             .dgvModMic.Rows(2).Cells(1).Value = modMgLimc
             .dgvModMic.Rows(3).Cells(1).Value = xmgmc

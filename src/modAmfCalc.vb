@@ -114,7 +114,7 @@ Module modAmfCalc
         Dim znocat As Single = (znc / catZn)
 
         Dim beocat As Single = (bec / catBe)
-        Dim mgoat As Single = (mgc / catMg)
+        Dim mgocat As Single = (mgc / catMg)
         Dim caocat As Single = (cac / catCa)
         Dim srocat As Single = (src / catSr)
         Dim pbocat As Single = (pbc / catPb)
@@ -145,7 +145,7 @@ Module modAmfCalc
         Dim mn2o3cation As Single = mn3cat * 1.5
         Dim fecation As Single = fe
         Dim mn2ocation As Single = mn2cat
-        Dim mgocation As Single = mgoat
+        Dim mgocation As Single = mgocat
         Dim cocation As Single = cocat
         Dim nication As Single = nicat
         Dim znocation As Single = znocat
@@ -222,7 +222,7 @@ Module modAmfCalc
         Dim fecat As Single = fe * coef
 
         Dim mn2catN As Single = mn2cat * coef
-        Dim mgcat As Single = mgoat * coef
+        Dim mgcat As Single = mgocat * coef
         Dim cocatN As Single = cocat * coef
         Dim nicatN As Single = nicat * coef
         Dim zncat As Single = znocat * coef

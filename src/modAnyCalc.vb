@@ -34,7 +34,6 @@ Module modAnyCalc
     'Calculation Cation from Oxigen Sumber; all Cations Atom per Oxigens
     Public Sub CalcDataAny()
         Dim faktorOany, faktorCatAny As Single
-        Dim ferr2 As Single
 
         deltaO = -(modCalcOption.fc * modCalcOption.xF + modCalcOption.clc * modCalcOption.xCl)
 
@@ -171,8 +170,7 @@ Module modAnyCalc
                     ' When the computed Fe3+ reaches or exceeds all iron, all iron becomes Fe3+
                     ' and Fe2+ is zero.
                     If dDroop < anyfei + anyfe Then
-                        ferr2 = anyfei + anyfe - dDroop
-                        anyfe = ferr2 ' Fe2+
+                        anyfe = anyfei + anyfe - dDroop ' Fe2+
                         anyfei = dDroop ' Fe3+
                     Else
                         anyfei = anyfe + anyfei

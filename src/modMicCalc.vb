@@ -114,7 +114,7 @@ Friend Module modMicCalc
             alvimc = almc - alivmc
         End If
 
-        Altot = alivmc + alvimc
+        altotmc = alivmc + alvimc
 
         ' Fe3+ fills whatever tetrahedral vacancy Al leaves. The rest goes to the octahedral site
         ' in pmfeimc.
@@ -165,7 +165,7 @@ Friend Module modMicCalc
         xmg = mgmc / (sumfe + mnmc + mgmc)
         Dim ksi As Single
         ' ie rises linearly with the octahedral share of Al and saturates at 100 from ksi = 0.5.
-        ksi = alvimc / Altot
+        ksi = alvimc / altotmc
         Dim ie As Single
         If ksi < 0.5 Then
             ie = ksi * 200
@@ -202,14 +202,14 @@ Friend Module modMicCalc
     Public Sub ClassifyMic() 'Определение названий слюд
         ' These are the interlayer cations; Max() finds the dominant one. The = tests compare
         ' copies of the same Single values, so they are exact. Ties go to K, then Na, then Ca.
-        Dim FecMin(6) As Single
-        FecMin(0) = namc
-        FecMin(1) = kmc
-        FecMin(2) = rbmc
-        FecMin(3) = csmc
-        FecMin(4) = camc
-        FecMin(5) = bamc
-        FecMin(6) = srmc
+        Dim InterlayerMic(6) As Single
+        InterlayerMic(0) = namc
+        InterlayerMic(1) = kmc
+        InterlayerMic(2) = rbmc
+        InterlayerMic(3) = csmc
+        InterlayerMic(4) = camc
+        InterlayerMic(5) = bamc
+        InterlayerMic(6) = srmc
         grNameMic = " "
         nameMic = ""
         ' Equal monovalent and divalent sums count as true micas.
@@ -253,11 +253,11 @@ Friend Module modMicCalc
                         ElseIf xmgmc >= 0.5 Then
                             ' This replaces the series name set above.
                             grNameMic = "Ряд истонита"
-                            If kmc = FecMin.Max() Then
+                            If kmc = InterlayerMic.Max() Then
                                 nameMic = "истонит"
-                            ElseIf namc = FecMin.Max() Then
+                            ElseIf namc = InterlayerMic.Max() Then
                                 nameMic = "preiswerkite"
-                            ElseIf camc = FecMin.Max() Then
+                            ElseIf camc = InterlayerMic.Max() Then
                                 nameMic = "клинтонит"
                             Else
                                 nameMic = "Не определен"
