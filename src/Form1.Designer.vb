@@ -957,11 +957,11 @@ Partial Class Form1
         Me.dgvTotalAmf.Location = New System.Drawing.Point(298, 189)
         Me.dgvTotalAmf.Name = "dgvTotalAmf"
         Me.dgvTotalAmf.ReadOnly = True
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
-        Me.InitializeComponentPart5()
-        Me.InitializeComponentPart6()
+        Me.InitializeAmphiboleAndPyroxeneTabs()
+        Me.InitializePyroxeneAndMicaTabs()
+        Me.InitializeMicaAndGarnetTabs()
+        Me.InitializeFeldsparAndAnyMineralTabs()
+        Me.InitializeAnyMineralAndOptionsTabs()
     End Sub
 
 End Class

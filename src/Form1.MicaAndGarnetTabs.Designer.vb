@@ -1,7 +1,7 @@
 Partial Public Class Form1
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeMicaAndGarnetTabs()
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
